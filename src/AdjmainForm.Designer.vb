@@ -822,7 +822,6 @@ Partial Class AdjmainForm
         '
         'SerialPort1
         '
-        Me.SerialPort1.ReceivedBytesThreshold = 256
         '
         'AdjmainForm
         '

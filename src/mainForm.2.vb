@@ -5,7 +5,7 @@ Partial Public Class mainForm
 
     Public m_CSVFileName As String = ""         'CSVファイル名
     Public m_ReportFileName As String = ""
-    Public m_tParameter As New TParameter()     'パラメータファイルデータ
+    Friend m_tParameter As New TParameter()     'パラメータファイルデータ
     Public m_minAdress As Long = 99999          'メモリエリア最小アドレス 20180307
     Public m_sendminAdress As Long = 99999      'メモリエリア最小のCPU送信アドレス
     Public m_maxAdress As Long = &H0            'メモリエリア最大アドレス

@@ -11,20 +11,13 @@ Partial Public Class mainForm
 
 
     '初期化中フラグ True:初期化中、False:初期化完了    2015/10/28
-    Private m_LoadEventFlag As Boolean
 
     'データグリッドの色定義    2016/01/27
-    Private m_CharColor() As Color
 
     'PVD値
-    Private mOldPvdValue As Integer
 
 #End Region
 
-    Friend WithEvents SerialPort1 As SerialPort
-    Friend WithEvents SplitContainer1 As SplitContainer
-    Friend WithEvents RichTextBox1 As RichTextBox
-    Friend WithEvents DataGridView1 As DataGridViewEx
 
 #Region "入力に対応する計算式変更"
     ''' <summary>PVのレンジ選択に伴う、計算式の変更 </summary>

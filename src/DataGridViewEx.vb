@@ -1,0 +1,4 @@
+''' <summary>The parameter grid of mainForm.</summary>
+Public Class DataGridViewEx
+    Inherits DataGridView
+End Class
