@@ -59,4 +59,118 @@ Module AdjModule
         End Try
     End Function
 
+#Region "Adjustment window (issue: adjustment)"
+    ' TODO(adj): everything in this region is a signature placeholder to be written for real.
+
+    ''' <summary>The controller's product code (PILC), serial number and firmware version.</summary>
+    Public Class TPilc
+        Public m_pilcstr As String = ""
+        Public m_serinostr As String = ""
+        Public m_pilc(19) As String
+        Public m_Model As Integer
+        Public m_Type As Integer
+        Public m_ver As String = ""
+        Public Sub pilcToSingleStr()
+            Throw New NotImplementedException() ' TODO(adj)
+        End Sub
+        Public Sub serinoToSingleStr()
+            Throw New NotImplementedException() ' TODO(adj)
+        End Sub
+    End Class
+
+    Public g_Pilc As New TPilc
+    Public m_AdjMainForm As AdjmainForm
+    Public AdjIndex As Integer
+    Public AdjButtons() As Button
+    Public TestButtons() As Button
+    Public mCloseFlag As Boolean
+    Public mC1R As UShort = &HFFFF
+    Public mC2R As UShort = &HFFFF
+    Public mAOT As UShort = &HFFFF
+    Public mSV As UShort = &HFFFF
+    Public Const mCR_ADR As Integer = 0 ' TODO(adj): address of the output 1 range row in Data
+    Public Const mSV_ADR As Integer = 0 ' TODO(adj)
+    Public Const mAOT_ADR As Integer = 0 ' TODO(adj)
+
+    Public Sub MessageOutPut(ByVal lbl As ToolStripStatusLabel, ByVal caption As String, ByVal msg As String, ByVal mFlag As Integer)
+        Throw New NotImplementedException() ' TODO(adj)
+    End Sub
+    Public Function WriteModBusValue(ByVal stNo As Integer, ByVal addr As Integer, ByVal count As Integer, ByVal data() As UShort) As Boolean
+        Throw New NotImplementedException() ' TODO(adj)
+    End Function
+    Public Function ReadModBusValue(ByVal stNo As Integer, ByVal addr As Integer, ByVal count As Integer, ByVal data() As UShort) As Boolean
+        Throw New NotImplementedException() ' TODO(adj)
+    End Function
+    Public Function Read04HModBusValue(ByVal stNo As Integer, ByVal addr As Integer, ByVal count As Integer, ByVal data() As UShort) As Boolean
+        Throw New NotImplementedException() ' TODO(adj)
+    End Function
+    Public Function WaitCMDEnd(ByVal addr As Integer) As Boolean
+        Throw New NotImplementedException() ' TODO(adj)
+    End Function
+    Public Sub SleepWait(ByVal ms As Integer)
+        Throw New NotImplementedException() ' TODO(adj)
+    End Sub
+    Public Function SendTestCommand(ByVal cmd As Integer, ByVal kind As Integer, ByVal data As Integer, ByVal data2 As Integer, ByVal caption As String) As Boolean
+        Throw New NotImplementedException() ' TODO(adj)
+    End Function
+    Public Function SendTestCommandClear(ByVal caption As String) As Boolean
+        Throw New NotImplementedException() ' TODO(adj)
+    End Function
+    Public Sub dbTableConvert(ByVal t As DataTable, ByVal keyCol As String, ByVal keyVal As String, ByVal valCol As String, ByVal newVal As String)
+        Throw New NotImplementedException() ' TODO(adj)
+    End Sub
+    Public Sub SetInitParaByPilc(ByVal pilc As TPilc)
+        Throw New NotImplementedException() ' TODO(adj)
+    End Sub
+    Public Function SetAdjButton() As Boolean
+        Throw New NotImplementedException() ' TODO(adj)
+    End Function
+    Public Sub SetTestButton()
+        Throw New NotImplementedException() ' TODO(adj)
+    End Sub
+    Public Sub SetPicturePos(ByVal idx As Integer, ByVal pics() As PictureBox)
+        Throw New NotImplementedException() ' TODO(adj)
+    End Sub
+
+#End Region
+
+#Region "Test tab (issue: test tab)"
+    ' TODO(test): everything in this region is a signature placeholder to be written for real.
+
+    Public TestIndex As Integer
+    Public ReadOnly BGCOLOR_INP As Color = Color.White ' TODO(test)
+
+    Public Sub TestRSO12Click(ByVal n As Integer)
+        Throw New NotImplementedException() ' TODO(test)
+    End Sub
+    Public Sub TestCO12Click(ByVal n As Integer)
+        Throw New NotImplementedException() ' TODO(test)
+    End Sub
+    Public Sub TestRSVClick(ByVal n As Integer)
+        Throw New NotImplementedException() ' TODO(test)
+    End Sub
+    Public Sub TestPFBCTClick(ByVal n As Integer)
+        Throw New NotImplementedException() ' TODO(test)
+    End Sub
+    Public Sub TestDIClick(ByVal n As Integer)
+        Throw New NotImplementedException() ' TODO(test)
+    End Sub
+    Public Sub TestDOClick(ByVal n As Integer)
+        Throw New NotImplementedException() ' TODO(test)
+    End Sub
+    Public Sub SendTestCVStart(ByVal cmd As Integer, ByVal kind As Integer, ByVal level As Integer, ByVal p4 As Integer, ByVal tcAdr As UShort, ByRef mInit As Integer, ByRef mTC As Long, ByVal caption As String, ByVal tdAdr As UShort, ByVal tdData As UShort)
+        Throw New NotImplementedException() ' TODO(test)
+    End Sub
+    Public Sub SendTestCVEnd(ByVal tcAdr As UShort, ByVal mInit As Integer, ByVal mTC As Long, ByVal caption As String)
+        Throw New NotImplementedException() ' TODO(test)
+    End Sub
+    Public Sub SetPicBackColor(ByVal idx As Integer, ByVal pics() As PictureBox)
+        Throw New NotImplementedException() ' TODO(test)
+    End Sub
+    Public Function GetDoNum(ByVal pilcPos As Integer) As Integer
+        Throw New NotImplementedException() ' TODO(test)
+    End Function
+
+#End Region
+
 End Module

@@ -1,0 +1,4 @@
+Public Class AdjPFBForm
+    Inherits Form
+    ' TODO(adj): placeholder
+End Class

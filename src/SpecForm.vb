@@ -1,0 +1,4 @@
+Public Class SpecForm
+    Inherits Form
+    ' TODO(adj): placeholder
+End Class
