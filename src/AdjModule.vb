@@ -60,76 +60,233 @@ Module AdjModule
     End Function
 
 #Region "Adjustment window (issue: adjustment)"
-    ' TODO(adj): everything in this region is a signature placeholder to be written for real.
 
     ''' <summary>The controller's product code (PILC), serial number and firmware version.</summary>
     Public Class TPilc
+        ''' <summary>The 20-character code as read from 30071, space padded.</summary>
         Public m_pilcstr As String = ""
+        ''' <summary>The 10-character serial number as read from 30091.</summary>
         Public m_serinostr As String = ""
-        Public m_pilc(19) As String
+        ''' <summary>One character per position of m_pilcstr (MOD_PILC_LEN entries).</summary>
+        Public m_pilc() As String = ToSingleStr("", MOD_PILC_LEN)
+        ''' <summary>One character per position of m_serinostr (MOD_SERNO_LEN entries).</summary>
+        Public m_serino() As String = ToSingleStr("", MOD_SERNO_LEN)
+        ''' <summary>Position 3 as a number; 4 when it is not a digit.</summary>
         Public m_Model As Integer
+        ''' <summary>2 when position 5 is T, S or V (communication), otherwise 1.</summary>
         Public m_Type As Integer
+        ''' <summary>Firmware version, four characters from 30017.</summary>
         Public m_ver As String = ""
+
         Public Sub pilcToSingleStr()
-            Throw New NotImplementedException() ' TODO(adj)
+            m_pilc = ToSingleStr(m_pilcstr, MOD_PILC_LEN)
         End Sub
+
         Public Sub serinoToSingleStr()
-            Throw New NotImplementedException() ' TODO(adj)
+            m_serino = ToSingleStr(m_serinostr, MOD_SERNO_LEN)
         End Sub
+
+        ''' <summary>True when the character at position pos is one of codes.</summary>
+        Public Function IsCode(ByVal pos As Integer, ByVal codes As String) As Boolean
+            Return m_pilc(pos).Trim() <> "" AndAlso codes.Contains(m_pilc(pos))
+        End Function
+
+        ''' <summary>Pads or cuts the text to mLen characters and returns them one per entry.</summary>
+        Private Shared Function ToSingleStr(ByVal str As String, ByVal mLen As Integer) As String()
+            Dim s As String = (str & Space(mLen)).Substring(0, mLen)
+            Dim ret(mLen - 1) As String
+            For i As Integer = 0 To mLen - 1
+                ret(i) = s.Substring(i, 1)
+            Next
+            Return ret
+        End Function
     End Class
 
     Public g_Pilc As New TPilc
     Public m_AdjMainForm As AdjmainForm
+    ''' <summary>Row of m_AdjTable for the open adjust form: 0-5 AdjCForm, 6 RSV, 7 CT, 8 PFB.</summary>
     Public AdjIndex As Integer
+    ''' <summary>O1C, O1V, O2C, O2V, O2TC, O2TV, RSV, CT, PFB (AdjmainForm.Form1_Load).</summary>
     Public AdjButtons() As Button
+    ''' <summary>O1R, O1S, O1C, O1V, O2R, O2S, O2C, O2V, O2TC, O2TV, RSV, CT, PFB, Di, Do13, Do45.</summary>
     Public TestButtons() As Button
+    ''' <summary>False while a close of an adjust or test form must still run its Break/End path.</summary>
     Public mCloseFlag As Boolean
+    ''' <summary>Output 1/2 range, AOT and SV as read before an adjustment; &amp;HFFFF = not read.</summary>
     Public mC1R As UShort = &HFFFF
     Public mC2R As UShort = &HFFFF
     Public mAOT As UShort = &HFFFF
     Public mSV As UShort = &HFFFF
-    Public Const mCR_ADR As Integer = 0 ' TODO(adj): address of the output 1 range row in Data
-    Public Const mSV_ADR As Integer = 0 ' TODO(adj)
-    Public Const mAOT_ADR As Integer = 0 ' TODO(adj)
+    ''' <summary>Output 1 range (output 2 range is the next register), SV and AOT: the Adress of
+    ''' those rows in the Data resource.</summary>
+    Public Const mCR_ADR As Integer = 0
+    Public Const mSV_ADR As Integer = 0
+    Public Const mAOT_ADR As Integer = 0
 
+    ''' <summary>Command word of the adjust/test command block; the step code, the adjust data and
+    ''' a second data word follow it (49502-49504).</summary>
+    Private Const CMD_ADR As Integer = 49501
+
+    ''' <summary>
+    ''' AdjmainForm's MessageOutPut for the adjust forms: mFlag 1 only logs, 2 logs and shows an
+    ''' error box, 3 and 4 also put the text in lbl, 5 logs and sets lbl without a box, any other
+    ''' value sets lbl and shows an information box. caption is the box title.
+    ''' </summary>
     Public Sub MessageOutPut(ByVal lbl As ToolStripStatusLabel, ByVal caption As String, ByVal msg As String, ByVal mFlag As Integer)
-        Throw New NotImplementedException() ' TODO(adj)
+        Select Case mFlag
+            Case 1
+                LogWrite(msg)
+            Case 2
+                LogWrite(msg)
+                MsgBox(msg, vbOKOnly Or MsgBoxStyle.Critical, caption)
+            Case 3, 4
+                LogWrite(msg)
+                lbl.Text = msg
+                MsgBox(msg, vbOKOnly Or MsgBoxStyle.Critical, caption)
+            Case 5
+                LogWrite(msg)
+                lbl.Text = msg
+            Case Else
+                lbl.Text = msg
+                MsgBox(msg, vbOKOnly Or MsgBoxStyle.Information, caption)
+        End Select
     End Sub
+
+    ''' <summary>Opens the loader's port when it is closed (Initialization closes it, and Fix and
+    ''' the adjust/test forms never connect).</summary>
+    Private Function PortOpen() As Boolean
+        If m_mainForm.SerialPort1.IsOpen Then Return True
+        Return m_mainForm.Connect()
+    End Function
+
+    ''' <summary>Writes count words of data from register addr (function 16) through mainForm.</summary>
     Public Function WriteModBusValue(ByVal stNo As Integer, ByVal addr As Integer, ByVal count As Integer, ByVal data() As UShort) As Boolean
-        Throw New NotImplementedException() ' TODO(adj)
+        If Not PortOpen() Then Return False
+        Return m_mainForm.SndCommand(stNo, addr, count, data)
     End Function
+
+    ''' <summary>Reads count holding registers from addr into data (function 03).</summary>
     Public Function ReadModBusValue(ByVal stNo As Integer, ByVal addr As Integer, ByVal count As Integer, ByVal data() As UShort) As Boolean
-        Throw New NotImplementedException() ' TODO(adj)
+        Return ReadRegisters(3, stNo, addr, count, data)
     End Function
+
+    ''' <summary>Reads count input registers from addr into data (function 04).</summary>
     Public Function Read04HModBusValue(ByVal stNo As Integer, ByVal addr As Integer, ByVal count As Integer, ByVal data() As UShort) As Boolean
-        Throw New NotImplementedException() ' TODO(adj)
+        Return ReadRegisters(4, stNo, addr, count, data)
     End Function
+
+    Private Function ReadRegisters(ByVal funCode As Byte, ByVal stNo As Integer, ByVal addr As Integer, ByVal count As Integer, ByVal data() As UShort) As Boolean
+        If Not PortOpen() Then Return False
+        If Not m_mainForm.RcvCommand(funCode, stNo, addr, count) Then Return False
+        Array.Copy(m_sendMBC.ReadWordData, data, count)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Polls register addr until the controller has finished the command written there (it
+    ''' reads 0). False on a failed read, or after about mTimerMaximum x 100 ms but at least 5 s.
+    ''' </summary>
     Public Function WaitCMDEnd(ByVal addr As Integer) As Boolean
-        Throw New NotImplementedException() ' TODO(adj)
+        Dim data(0) As UShort
+        Dim limit As Date = Now.AddMilliseconds(Math.Max(mTimerMaximum * 100, 5000))
+        Do
+            If Not ReadModBusValue(1, addr, 1, data) Then Return False
+            If data(0) = 0 Then Return True
+            SleepWait(100)
+        Loop While Now < limit
+        Return False
     End Function
+
     Public Sub SleepWait(ByVal ms As Integer)
-        Throw New NotImplementedException() ' TODO(adj)
+        Others.Sleep(ms)
     End Sub
+
+    ''' <summary>
+    ''' Puts the controller into an adjust/test mode: kind, data and data2 go to 49502-49504, then
+    ''' cmd to 49501, and the command is waited for. The mode lasts until SendTestCommandClear.
+    ''' </summary>
     Public Function SendTestCommand(ByVal cmd As Integer, ByVal kind As Integer, ByVal data As Integer, ByVal data2 As Integer, ByVal caption As String) As Boolean
-        Throw New NotImplementedException() ' TODO(adj)
+        Try
+            If Not WriteModBusValue(1, CMD_ADR + 1, 3, New UShort() {kind, data, data2}) Then Return False
+            If Not WriteModBusValue(1, CMD_ADR, 1, New UShort() {cmd}) Then Return False
+            Return WaitCMDEnd(CMD_ADR)
+        Catch ex As Exception
+            MessageOutPut(m_AdjMainForm.CommunicationResult, caption, ex.Message, MessageOutNum)
+            Return False
+        End Try
     End Function
+
+    ''' <summary>Ends the controller's adjust/test mode: zeros to the command block 49501-49504.</summary>
     Public Function SendTestCommandClear(ByVal caption As String) As Boolean
-        Throw New NotImplementedException() ' TODO(adj)
+        Try
+            Return WriteModBusValue(1, CMD_ADR, 4, New UShort() {0, 0, 0, 0})
+        Catch ex As Exception
+            MessageOutPut(m_AdjMainForm.CommunicationResult, caption, ex.Message, MessageOutNum)
+            Return False
+        End Try
     End Function
+
+    ''' <summary>Sets valCol to newVal in every row of t whose keyCol reads keyVal.</summary>
     Public Sub dbTableConvert(ByVal t As DataTable, ByVal keyCol As String, ByVal keyVal As String, ByVal valCol As String, ByVal newVal As String)
-        Throw New NotImplementedException() ' TODO(adj)
+        For Each row As DataRow In t.Rows
+            If row(keyCol).ToString() = keyVal Then row(valCol) = newVal
+        Next
     End Sub
+
+    ''' <summary>
+    ''' Copies the initial values of m_InitTable that fit the PILC into the PCValue of the
+    ''' m_dataTable rows with the same No. A row applies when it names no PILC position (POS), or
+    ''' when the character at POS is one of its CODE characters; a later row wins.
+    ''' </summary>
     Public Sub SetInitParaByPilc(ByVal pilc As TPilc)
-        Throw New NotImplementedException() ' TODO(adj)
+        For Each init As DataRow In m_InitTable.Rows
+            If IsDBNull(init("POS")) OrElse pilc.IsCode(CInt(init("POS")), init("CODE").ToString()) Then
+                dbTableConvert(m_dataTable, "No", init("NO").ToString(), "PCValue", init("CValue").ToString())
+            End If
+        Next
     End Sub
+
+    ''' <summary>
+    ''' Enables the adjust buttons of what the PILC says is fitted: current (C) and voltage (V)
+    ''' outputs 1 (position 6) and 2 (position 7), output 2 as transfer output when the option
+    ''' (position 12) is 2, RSV (option 1), CT (3), PFB (4). True when any is enabled.
+    ''' </summary>
     Public Function SetAdjButton() As Boolean
-        Throw New NotImplementedException() ' TODO(adj)
+        Dim p As TPilc = g_Pilc
+        Dim transfer As Boolean = p.IsCode(12, "2")
+        Dim fitted() As Boolean = {p.IsCode(6, "C"), p.IsCode(6, "V"), p.IsCode(7, "C") And Not transfer, p.IsCode(7, "V") And Not transfer,
+                                   p.IsCode(7, "C") And transfer, p.IsCode(7, "V") And transfer, p.IsCode(12, "1"), p.IsCode(12, "3"), p.IsCode(12, "4")}
+        For i As Integer = 0 To AdjButtons.Length - 1
+            AdjButtons(i).Enabled = fitted(i)
+        Next
+        Return fitted.Contains(True)
     End Function
+
+    ''' <summary>
+    ''' Enables the test buttons the same way, relay (R) and SSR (S) outputs too; the digital
+    ''' inputs always; Do1-3 and Do4-5 when positions 9 and 11 give a count.
+    ''' </summary>
     Public Sub SetTestButton()
-        Throw New NotImplementedException() ' TODO(adj)
+        Dim p As TPilc = g_Pilc
+        Dim transfer As Boolean = p.IsCode(12, "2")
+        Dim fitted() As Boolean = {p.IsCode(6, "R"), p.IsCode(6, "S"), p.IsCode(6, "C"), p.IsCode(6, "V"),
+                                   p.IsCode(7, "R"), p.IsCode(7, "S"), p.IsCode(7, "C") And Not transfer, p.IsCode(7, "V") And Not transfer,
+                                   p.IsCode(7, "C") And transfer, p.IsCode(7, "V") And transfer, p.IsCode(12, "1"), p.IsCode(12, "3"), p.IsCode(12, "4"),
+                                   True, p.IsCode(9, "123"), p.IsCode(11, "12")}
+        For i As Integer = 0 To TestButtons.Length - 1
+            TestButtons(i).Enabled = fitted(i)
+        Next
     End Sub
+
+    ''' <summary>
+    ''' Lights step picture idx (Blue) and clears the others (Wheat). A negative idx lights the
+    ''' first step; an idx past the last step lights none.
+    ''' </summary>
     Public Sub SetPicturePos(ByVal idx As Integer, ByVal pics() As PictureBox)
-        Throw New NotImplementedException() ' TODO(adj)
+        If idx < 0 Then idx = 0
+        For i As Integer = 0 To pics.Length - 1
+            pics(i).BackColor = If(i = idx, Color.Blue, Color.Wheat)
+        Next
     End Sub
 
 #End Region

@@ -25,6 +25,22 @@ Public Class FirstForm
         OpenLoader(2)
     End Sub
 
+    ''' <summary>
+    ''' The adjustment window. The one mainForm of the run is loaded (its Load builds the grid and
+    ''' the hash tables that Initialization needs) but kept out of sight.
+    ''' </summary>
+    Private Sub BtnAdjust_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdjust.Click
+        m_ModeSelect = 0
+        m_mainForm = New mainForm()
+        m_mainForm.ShowInTaskbar = False
+        m_mainForm.Opacity = 0
+        m_mainForm.Show()
+        m_mainForm.Hide()
+        m_AdjMainForm = New AdjmainForm()
+        m_AdjMainForm.Show()
+        Me.Close()
+    End Sub
+
     ''' <summary>Opens the one mainForm of the run as the visible parameter loader.</summary>
     Private Sub OpenLoader(ByVal mode As Integer)
         m_ModeSelect = mode
