@@ -458,8 +458,12 @@ Partial Public Class mainForm
         Return bResult
     End Function
 
-    Private Sub cmbPortName_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPortName.Click
-
+    Private Sub cmbPortName_Select(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPortName.SelectedIndexChanged
+        Try
+            m_sendMBC.portNo = cmbPortName.Text
+        Catch ex As Exception
+            MessageOutPut(ex.Message, MessageOutNum)
+        End Try
     End Sub
 
 End Class

@@ -182,6 +182,41 @@ Partial Public Class mainForm
 
     End Sub
     Private Sub mainForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Try
+            ' Saves what InitializeSettings and Load restore at the next start.
+            Dim objMySettings As My.MySettings = My.Settings
+            objMySettings.SerialPort = cmbPortName.Text
+            objMySettings.CSVFileName = m_CSVFileName
+            objMySettings.ReportFileName = m_ReportFileName
+            objMySettings.gridC0 = gridColumnWidth(0)
+            objMySettings.gridC1 = gridColumnWidth(1)
+            objMySettings.gridC2 = gridColumnWidth(2)
+            objMySettings.gridC3 = gridColumnWidth(3)
+            objMySettings.gridC4 = gridColumnWidth(4)
+            objMySettings.gridC5 = gridColumnWidth(5)
+            If ToolStripMenuItemBR9600.Checked Then
+                objMySettings.Baudrate = 9600
+            ElseIf ToolStripMenuItemBR19200.Checked Then
+                objMySettings.Baudrate = 19200
+            ElseIf ToolStripMenuItemBR115k.Checked Then
+                objMySettings.Baudrate = 115200
+            Else
+                objMySettings.Baudrate = 38400
+            End If
+            If ToolStripMenuItemPTEven.Checked Then
+                objMySettings.Parity = 2
+            ElseIf ToolStripMenuItemPTOdd.Checked Then
+                objMySettings.Parity = 1
+            Else
+                objMySettings.Parity = 0
+            End If
+            objMySettings.formW = Width
+            objMySettings.formH = Height
+            objMySettings.WDMax = RECVSENDWORD_MAX
+            objMySettings.Save()
+        Catch ex As Exception
+            MessageOutPut(ex.Message, AdjModule.MessageOutNum)
+        End Try
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -193,6 +228,7 @@ Partial Public Class mainForm
 
             SetEnvironment()
             SetSerialPortName(1, My.Settings.SerialPort)
+            m_sendMBC.portNo = cmbPortName.Text
 
             CommunicationResult.Text = ""
 
