@@ -10,9 +10,9 @@ Public Module TestSupport
     Public Sub StartUp()
         If m_started Then Return
         m_started = True
-        Dim app As New My.MyApplication()
+        Dim app As New Global.PXFAdjLoader.My.MyApplication()
         For Each name In {"SetXMLFileName", "loadXmlFile", "SetXMLMessage", "loadAdjXmlFile"}
-            Dim m = GetType(My.MyApplication).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic)
+            Dim m = GetType(Global.PXFAdjLoader.My.MyApplication).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic)
             m.Invoke(app, If(m.GetParameters().Length = 1, New Object() {"English"}, Nothing))
         Next
         m_newFont = Global.PXFAdjLoader.My.MySettings.Default.Font
