@@ -119,9 +119,9 @@ Module AdjModule
     Public mSV As UShort = &HFFFF
     ''' <summary>Output 1 range (output 2 range is the next register), SV and AOT: the Adress of
     ''' those rows in the Data resource.</summary>
-    Public Const mCR_ADR As Integer = 0
-    Public Const mSV_ADR As Integer = 0
-    Public Const mAOT_ADR As Integer = 0
+    Public Const mCR_ADR As Integer = 40311
+    Public Const mSV_ADR As Integer = 40301
+    Public Const mAOT_ADR As Integer = 40315
 
     ''' <summary>Command word of the adjust/test command block; the step code, the adjust data and
     ''' a second data word follow it (49502-49504).</summary>
