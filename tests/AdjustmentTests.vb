@@ -130,13 +130,20 @@ Public Class AdjustmentTests
             If m_mainForm IsNot Nothing AndAlso Not m_mainForm.IsDisposed Then m_mainForm.Dispose()
             m_AdressHashtable.Clear()
             m_AbbrNameHashtable.Clear()
-            Dim first As New FirstForm()
-            first.Show()
-            first.BtnAdjust.PerformClick()
-            Application.DoEvents()
+            ' As the program's start-up sets it.
+            ver = GetType(AdjmainForm).Assembly.GetName().Version
+            Assert.Empty(Answering(DialogResult.OK, Sub()
+                                                       Dim first As New FirstForm()
+                                                       first.Show()
+                                                       first.BtnAdjust.PerformClick()
+                                                       Application.DoEvents()
+                                                   End Sub))
         End If
-        m_AdjMainForm.cmbPortName.SelectedItem = Link
-        Return m_AdjMainForm
+        ' The operator's port choice: the list is refreshed when the box is clicked.
+        Dim f = m_AdjMainForm
+        GetType(AdjmainForm).GetMethod("cmbPortName_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {f.cmbPortName, EventArgs.Empty})
+        f.cmbPortName.SelectedItem = Link
+        Return f
     End Function
 
     ''' <summary>Data UpLoad from a device with these presets, confirming both prompts.</summary>
@@ -148,11 +155,12 @@ Public Class AdjustmentTests
 
     ''' <summary>UpLoad, Specification and Initialization, as before any adjustment.</summary>
     Private Shared Function Initialize(pilc As String) As AdjmainForm
-        UpLoad(pilc)
+        Dim boxes = UpLoad(pilc)
+        Assert.Equal(GetXMLMessage("uploadMessage"), boxes.Last())
         Dim f = m_AdjMainForm
         Press(f.BtnSpec)
         OpenForm(Of SpecForm)().Close()
-        Answering(DialogResult.Yes, Sub() Press(f.BtnSpecInit))
+        Assert.Equal(GetXMLMessage("downloadMessage"), Answering(DialogResult.Yes, Sub() Press(f.BtnSpecInit)).Last())
         Return f
     End Function
 
@@ -170,13 +178,11 @@ Public Class AdjustmentTests
     Public Sub PortChoiceFeedsTheModbusPort()
         AdjDevice.Start("")
         Dim f = OpenAdjustment()
-        m_sendMBC.portNo = ""
-        f.cmbPortName.SelectedIndex = -1
-        Dim click = GetType(AdjmainForm).GetMethod("cmbPortName_Click", BindingFlags.Instance Or BindingFlags.NonPublic)
-        click.Invoke(f, {f.cmbPortName, EventArgs.Empty})
         Assert.Contains(Link, f.cmbPortName.Items.Cast(Of String)())
-        f.cmbPortName.SelectedItem = Link
         Assert.Equal(Link, m_sendMBC.portNo)
+        Dim data(0) As UShort
+        Assert.True(Read04HModBusValue(1, 30017, 1, data))
+        Assert.Equal(AscW("F"), CInt(data(0)))
     End Sub
 
     <Fact>
@@ -292,7 +298,7 @@ Public Class AdjustmentTests
 
     Private Shared Sub AssertSteps(log As String, ParamArray codes() As Integer)
         Dim started = log.Split(CChar(vbLf)).Where(Function(l) l.Contains("command 0x0001 started")).ToList()
-        Assert.Equal(codes.Select(Function(c) $"49502 = 0x{c:X4}"), started.Select(Function(l) l.Substring(l.IndexOf("49502"), 13)))
+        Assert.Equal(codes.Select(Function(c) $"49502 = 0x{c:X4}"), started.Select(Function(l) l.Substring(l.IndexOf("49502"), 14)))
     End Sub
 
     <Fact>
