@@ -174,8 +174,8 @@ Public Class MultiStation
             '行番号を描く
             TextRenderer.DrawText(e.Graphics, _
                 (e.RowIndex + 1).ToString(), _
-                e.InheritedRowStyle.Font, r, _
-                e.InheritedRowStyle.ForeColor, _
+                If(e.InheritedRowStyle.Font, dgv.Font), r, _
+                If(e.InheritedRowStyle.ForeColor.IsEmpty, dgv.ForeColor, e.InheritedRowStyle.ForeColor), _
                 TextFormatFlags.Right Or TextFormatFlags.VerticalCenter)
         End If
     End Sub

@@ -344,7 +344,7 @@ Partial Public Class mainForm
                             ParaArray = AttrString.Split(CChar(","))
                             If ParaArray(0).Equals("btn") Then
                                 ButtonCell = New DataGridViewButtonCell
-                                ButtonCell.FlatStyle = FlatStyle.Popup
+                                ButtonCell.FlatStyle = FlatStyle.Flat ' Mono refuses Popup on a button cell
                                 ButtonCell.Tag = ParaArray(1)
                                 .Item("Value", RowNum) = ButtonCell
                                 .Item("Value", RowNum).Value = getXMLComboItem(CInt(ParaArray(1)), CInt(m_dataTable.Rows(i).Item("PCValue")))

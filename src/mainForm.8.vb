@@ -520,8 +520,8 @@ Partial Public Class mainForm
 
                 ' Draw the row number in the row headers bounds
                 TextRenderer.DrawText(e.Graphics, rowNO, _
-                    e.InheritedRowStyle.Font, bounds, _
-                    e.InheritedRowStyle.ForeColor, _
+                    If(e.InheritedRowStyle.Font, dgv.Font), bounds, _
+                    If(e.InheritedRowStyle.ForeColor.IsEmpty, dgv.ForeColor, e.InheritedRowStyle.ForeColor), _
                     TextFormatFlags.Right Or TextFormatFlags.VerticalCenter)
 
             End If
