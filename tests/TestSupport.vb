@@ -29,14 +29,21 @@ Public Module TestSupport
         MessageOutNum = MessageOutKind.OutPutOnly
     End Sub
 
-    ''' <summary>The loader as FirstForm's offline choice opens it, talking to the stand-in.</summary>
+    ''' <summary>
+    ''' A fresh loader as FirstForm's offline choice opens it, talking to the stand-in. The one
+    ''' loader of a run fills the module's hash tables, so the previous one goes first.
+    ''' </summary>
     Public Function OpenLoader() As mainForm
         StartUp()
-        If m_mainForm Is Nothing Then
-            m_ModeSelect = 1
-            m_mainForm = New mainForm()
-            m_mainForm.Show()
+        If m_mainForm IsNot Nothing Then
+            m_mainForm.Close()
+            m_AdressHashtable.Clear()
+            m_AbbrNameHashtable.Clear()
         End If
+        SelectStationItem = "1"
+        m_ModeSelect = 1
+        m_mainForm = New mainForm()
+        m_mainForm.Show()
         m_sendMBC.portNo = DevicePort
         Return m_mainForm
     End Function
@@ -60,4 +67,46 @@ Public Module TestSupport
         End Using
     End Sub
 
+    ''' <summary>Calls a private member of the program's own classes (a handler, say) by name.</summary>
+    Public Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
+        Dim m = target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Return m.Invoke(target, args)
+    End Function
+
+    ''' <summary>Runs a click handler of a form as the user's click does.</summary>
+    Public Sub Click(target As Object, handler As String)
+        CallPrivate(target, handler, Nothing, EventArgs.Empty)
+    End Sub
+
 End Module
+
+''' <summary>
+''' The test's own hand on the program's message boxes: while it lives, every box that opens is
+''' answered with the given result, and its caption is kept.
+''' </summary>
+Public Class BoxAnswerer
+    Implements IDisposable
+
+    Public ReadOnly Answered As New List(Of String)
+    Private ReadOnly m_result As DialogResult
+    Private WithEvents m_timer As New Timer With {.Interval = 50}
+
+    Public Sub New(result As DialogResult)
+        m_result = result
+        m_timer.Start()
+    End Sub
+
+    Private Sub Answer(sender As Object, e As EventArgs) Handles m_timer.Tick
+        For Each f As Form In New ArrayList(Application.OpenForms)
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                Answered.Add(f.Text)
+                f.DialogResult = m_result
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_timer.Dispose()
+    End Sub
+
+End Class
