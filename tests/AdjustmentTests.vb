@@ -1,47 +1,16 @@
 Imports System.Reflection
 
-''' <summary>
-''' The device stand-in (stubs/) on a link of its own, restarted only when a test needs other
-''' presets; its log tells which commands reached it.
-''' </summary>
+''' <summary>The device stand-in's log (test.sh starts it; RestartDevice gives it other presets).</summary>
 Friend Module AdjDevice
-    Public Const Link As String = "/dev/ttyUSB57"
-    Private Const RunDir As String = "/tmp/pxfdev-adjtest"
-    Private m_args As String
-
-    Private Sub Script(name As String, args As String)
-        Dim stubs = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs"))
-        Dim psi As New ProcessStartInfo("bash", IO.Path.Combine(stubs, name) & " " & args) With {.UseShellExecute = False}
-        psi.EnvironmentVariables("PXFDEV_LINK") = Link
-        psi.EnvironmentVariables("PXFDEV_PTY") = RunDir & "-pty"
-        psi.EnvironmentVariables("PXFDEV_RUN") = RunDir
-        psi.EnvironmentVariables.Remove("LD_PRELOAD")
-        Using p = Process.Start(psi)
-            p.WaitForExit()
-        End Using
-    End Sub
-
-    ''' <summary>Starts the device with these options unless it already runs with them.</summary>
-    Public Sub Start(args As String)
-        If args = m_args Then Return
-        If m_mainForm IsNot Nothing AndAlso m_mainForm.SerialPort1.IsOpen Then m_mainForm.SerialPort1.Close()
-        [Stop]()
-        Script("start-device.sh", args)
-        m_args = args
-    End Sub
-
-    Public Sub [Stop]()
-        Script("stop-device.sh", "")
-        m_args = Nothing
-    End Sub
+    Private ReadOnly LogFile As String = If(Environment.GetEnvironmentVariable("PXFDEV_RUN"), "/tmp/pxfdev") & "/device.log"
 
     ''' <summary>Lines the device logged since the count mark.</summary>
     Public Function LogSince(mark As Integer) As String
-        Return String.Join(vbLf, IO.File.ReadAllLines(RunDir & "/device.log").Skip(mark))
+        Return String.Join(vbLf, IO.File.ReadAllLines(LogFile).Skip(mark))
     End Function
 
     Public Function LogMark() As Integer
-        Return IO.File.ReadAllLines(RunDir & "/device.log").Length
+        Return IO.File.ReadAllLines(LogFile).Length
     End Function
 
     ''' <summary>Holding registers read back through the program's own helper.</summary>
@@ -52,20 +21,12 @@ Friend Module AdjDevice
     End Function
 End Module
 
-Public Class AdjDeviceFixture
-    Implements IDisposable
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AdjDevice.Stop()
-    End Sub
-End Class
-
 ''' <summary>
 ''' The adjustment window as an operator runs it against the device stand-in: start, port, Data
 ''' UpLoad, Specification, Initialization, the adjustments, Fix, About and Exit.
 ''' </summary>
 <Collection("UI")>
 Public Class AdjustmentTests
-    Implements IClassFixture(Of AdjDeviceFixture)
 
     ' PILC presets (index 3 model, 5 type, 6/7 outputs 1/2, 9 Do1-3, 11 Do4-5, 12 option).
     ''' <summary>Model 9, communication, O1 current, O2 voltage, 3 Do1-3, 2 Do4-5, CT input.</summary>
@@ -122,6 +83,8 @@ Public Class AdjustmentTests
     ''' <summary>FirstForm's adjustment choice (fresh: as a new run of the program).</summary>
     Private Shared Function OpenAdjustment(Optional fresh As Boolean = False) As AdjmainForm
         StartUp()
+        ' The loader tests open a loader of their own in its place.
+        fresh = fresh OrElse m_mainForm Is Nothing OrElse m_mainForm.IsDisposed OrElse m_mainForm.Visible
         If fresh AndAlso m_AdjMainForm IsNot Nothing AndAlso Not m_AdjMainForm.IsDisposed Then
             Answering(DialogResult.Yes, Sub() m_AdjMainForm.Close())
         End If
@@ -141,14 +104,14 @@ Public Class AdjustmentTests
         End If
         ' The operator's port choice: the list is refreshed when the box is clicked.
         Dim f = m_AdjMainForm
-        GetType(AdjmainForm).GetMethod("cmbPortName_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {f.cmbPortName, EventArgs.Empty})
-        f.cmbPortName.SelectedItem = Link
+        Click(f, "cmbPortName_Click")
+        f.cmbPortName.SelectedItem = DevicePort
         Return f
     End Function
 
     ''' <summary>Data UpLoad from a device with these presets, confirming both prompts.</summary>
     Private Shared Function UpLoad(pilc As String, Optional version As String = "F10 ") As List(Of String)
-        AdjDevice.Start($"--pilc {pilc} --version ""{version}"" --serial SN12345678")
+        RestartDevice("--pilc", pilc, "--version", version, "--serial", "SN12345678")
         Dim f = OpenAdjustment()
         Return Answering(DialogResult.Yes, Sub() Press(f.BtnSpecUpLoad))
     End Function
@@ -176,10 +139,10 @@ Public Class AdjustmentTests
 
     <Fact>
     Public Sub PortChoiceFeedsTheModbusPort()
-        AdjDevice.Start("")
+        RestartDevice()
         Dim f = OpenAdjustment()
-        Assert.Contains(Link, f.cmbPortName.Items.Cast(Of String)())
-        Assert.Equal(Link, m_sendMBC.portNo)
+        Assert.Contains(DevicePort, f.cmbPortName.Items.Cast(Of String)())
+        Assert.Equal(DevicePort, m_sendMBC.portNo)
         Dim data(0) As UShort
         Assert.True(Read04HModBusValue(1, 30017, 1, data))
         Assert.Equal(AscW("F"), CInt(data(0)))
@@ -340,7 +303,7 @@ Public Class AdjustmentTests
 
     <Fact>
     Public Sub WaitCmdEndGivesUpWhenTheCommandNeverEnds()
-        AdjDevice.Start("")
+        RestartDevice()
         OpenAdjustment()
         Assert.True(WriteModBusValue(1, 49510, 1, New UShort() {7}))
         Dim sw = Stopwatch.StartNew()
@@ -364,7 +327,7 @@ Public Class AdjustmentTests
         Assert.True(f.IsDisposed)
         Assert.True(m_mainForm.IsDisposed)
         Global.PXFAdjLoader.My.MySettings.Default.Reload()
-        Assert.Equal(Link, Global.PXFAdjLoader.My.MySettings.Default.SerialPort)
+        Assert.Equal(DevicePort, Global.PXFAdjLoader.My.MySettings.Default.SerialPort)
     End Sub
 
 End Class
