@@ -581,7 +581,7 @@ Public Class AdjmainForm
         End Try
     End Sub
 
-    Private Sub cmbPortName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbPortName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPortName.TextChanged
         Try
             m_sendMBC.portNo = cmbPortName.Text
         Catch ex As Exception
