@@ -143,6 +143,9 @@ Public Class AdjustmentTests
         Dim f = OpenAdjustment()
         Assert.Contains(DevicePort, f.cmbPortName.Items.Cast(Of String)())
         Assert.Equal(DevicePort, m_sendMBC.portNo)
+        f.cmbPortName.Text = "/dev/ttyUSB0"
+        Assert.Equal("/dev/ttyUSB0", m_sendMBC.portNo)
+        f.cmbPortName.SelectedItem = DevicePort
         Dim data(0) As UShort
         Assert.True(Read04HModBusValue(1, 30017, 1, data))
         Assert.Equal(AscW("F"), CInt(data(0)))
