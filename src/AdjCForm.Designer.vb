@@ -111,7 +111,7 @@ Partial Class AdjCForm
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 200.0!))
         Me.TableLayoutPanel2.Controls.Add(Me.TableLayoutPanel3, 2, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.LblStep1Msg, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.LblStep1Msg, 1, 0)
         Me.TableLayoutPanel2.Controls.Add(Me.LblStep1, 0, 0)
         Me.TableLayoutPanel2.Location = New System.Drawing.Point(37, 63)
         Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
@@ -209,7 +209,7 @@ Partial Class AdjCForm
         Me.TableLayoutPanel4.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel4.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 200.0!))
         Me.TableLayoutPanel4.Controls.Add(Me.TableLayoutPanel5, 2, 0)
-        Me.TableLayoutPanel4.Controls.Add(Me.LblStep2Msg, 0, 0)
+        Me.TableLayoutPanel4.Controls.Add(Me.LblStep2Msg, 1, 0)
         Me.TableLayoutPanel4.Controls.Add(Me.LblStep2, 0, 0)
         Me.TableLayoutPanel4.Location = New System.Drawing.Point(37, 263)
         Me.TableLayoutPanel4.Margin = New System.Windows.Forms.Padding(0)

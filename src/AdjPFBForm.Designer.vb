@@ -83,7 +83,7 @@ Partial Class AdjPFBForm
         Me.TableLayoutPanel2.ColumnCount = 2
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 100.0!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TableLayoutPanel2.Controls.Add(Me.LblStep1Msg, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.LblStep1Msg, 1, 0)
         Me.TableLayoutPanel2.Controls.Add(Me.LblStep1, 0, 0)
         Me.TableLayoutPanel2.Location = New System.Drawing.Point(37, 63)
         Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
@@ -142,7 +142,7 @@ Partial Class AdjPFBForm
         Me.TableLayoutPanel3.ColumnCount = 2
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 100.0!))
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TableLayoutPanel3.Controls.Add(Me.LblStep2Msg, 0, 0)
+        Me.TableLayoutPanel3.Controls.Add(Me.LblStep2Msg, 1, 0)
         Me.TableLayoutPanel3.Controls.Add(Me.LblStep2, 0, 0)
         Me.TableLayoutPanel3.Location = New System.Drawing.Point(37, 129)
         Me.TableLayoutPanel3.Name = "TableLayoutPanel3"

@@ -96,7 +96,7 @@
         Me.TableLayoutPanel2.ColumnCount = 2
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 100.0!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TableLayoutPanel2.Controls.Add(Me.LblStep1Msg, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.LblStep1Msg, 1, 0)
         Me.TableLayoutPanel2.Controls.Add(Me.LblStep1, 0, 0)
         Me.TableLayoutPanel2.Location = New System.Drawing.Point(37, 63)
         Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
@@ -155,7 +155,7 @@
         Me.TableLayoutPanel3.ColumnCount = 2
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 100.0!))
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TableLayoutPanel3.Controls.Add(Me.LblStep2Msg, 0, 0)
+        Me.TableLayoutPanel3.Controls.Add(Me.LblStep2Msg, 1, 0)
         Me.TableLayoutPanel3.Controls.Add(Me.LblStep2, 0, 0)
         Me.TableLayoutPanel3.Location = New System.Drawing.Point(37, 129)
         Me.TableLayoutPanel3.Name = "TableLayoutPanel3"
@@ -205,7 +205,7 @@
         Me.TableLayoutPanel4.ColumnCount = 2
         Me.TableLayoutPanel4.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 100.0!))
         Me.TableLayoutPanel4.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TableLayoutPanel4.Controls.Add(Me.LblStep3Msg, 0, 0)
+        Me.TableLayoutPanel4.Controls.Add(Me.LblStep3Msg, 1, 0)
         Me.TableLayoutPanel4.Controls.Add(Me.LblStep3, 0, 0)
         Me.TableLayoutPanel4.Location = New System.Drawing.Point(37, 196)
         Me.TableLayoutPanel4.Name = "TableLayoutPanel4"
@@ -255,7 +255,7 @@
         Me.TableLayoutPanel5.ColumnCount = 2
         Me.TableLayoutPanel5.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 100.0!))
         Me.TableLayoutPanel5.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TableLayoutPanel5.Controls.Add(Me.LblStep4Msg, 0, 0)
+        Me.TableLayoutPanel5.Controls.Add(Me.LblStep4Msg, 1, 0)
         Me.TableLayoutPanel5.Controls.Add(Me.LblStep4, 0, 0)
         Me.TableLayoutPanel5.Location = New System.Drawing.Point(36, 263)
         Me.TableLayoutPanel5.Name = "TableLayoutPanel5"
