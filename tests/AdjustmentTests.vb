@@ -105,6 +105,7 @@ Public Class AdjustmentTests
         ' The operator's port choice: the list is refreshed when the box is clicked.
         Dim f = m_AdjMainForm
         Click(f, "cmbPortName_Click")
+        f.cmbPortName.SelectedIndex = -1
         f.cmbPortName.SelectedItem = DevicePort
         Return f
     End Function
@@ -145,6 +146,7 @@ Public Class AdjustmentTests
         Assert.Equal(DevicePort, m_sendMBC.portNo)
         f.cmbPortName.Text = "/dev/ttyUSB0"
         Assert.Equal("/dev/ttyUSB0", m_sendMBC.portNo)
+        f.cmbPortName.SelectedIndex = -1
         f.cmbPortName.SelectedItem = DevicePort
         Dim data(0) As UShort
         Assert.True(Read04HModBusValue(1, 30017, 1, data))
