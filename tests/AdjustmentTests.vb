@@ -83,12 +83,11 @@ Public Class AdjustmentTests
     ''' <summary>FirstForm's adjustment choice (fresh: as a new run of the program).</summary>
     Private Shared Function OpenAdjustment(Optional fresh As Boolean = False) As AdjmainForm
         StartUp()
-        ' The loader tests open a loader of their own in its place.
-        fresh = fresh OrElse m_mainForm Is Nothing OrElse m_mainForm.IsDisposed OrElse m_mainForm.Visible
-        If fresh AndAlso m_AdjMainForm IsNot Nothing AndAlso Not m_AdjMainForm.IsDisposed Then
-            Answering(DialogResult.Yes, Sub() m_AdjMainForm.Close())
-        End If
-        If m_AdjMainForm Is Nothing OrElse m_AdjMainForm.IsDisposed Then
+        ' Other tests open a loader or an unshown adjustment window of their own in its place.
+        fresh = fresh OrElse m_mainForm Is Nothing OrElse m_mainForm.IsDisposed OrElse m_mainForm.Visible OrElse
+                m_AdjMainForm Is Nothing OrElse m_AdjMainForm.IsDisposed OrElse Not m_AdjMainForm.Visible
+        If fresh Then
+            If m_AdjMainForm IsNot Nothing AndAlso m_AdjMainForm.Visible Then Answering(DialogResult.Yes, Sub() m_AdjMainForm.Close())
             ' A new run: one mainForm, whose Load fills the two hash tables again.
             If m_mainForm IsNot Nothing AndAlso Not m_mainForm.IsDisposed Then m_mainForm.Dispose()
             m_AdressHashtable.Clear()
