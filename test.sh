@@ -13,7 +13,7 @@ fi
 dotnet build -c Release tests/PXFAdjLoader.Tests.vbproj
 stubs/stop-device.sh >/dev/null 2>&1 || true
 stubs/start-device.sh
-trap 'stubs/stop-device.sh >/dev/null 2>&1 || true' EXIT
+trap '"$root/stubs/stop-device.sh" >/dev/null 2>&1 || true' EXIT
 runner="$(dotnet nuget locals global-packages --list | sed 's/^[^:]*: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 cd tests/bin/Release/net48
 status=0
