@@ -193,9 +193,9 @@ Public Class AdjustmentTests
 
     <Fact>
     Public Sub InitializationWritesThePilcParameterSetAndEnablesWhatIsFitted()
-        Dim mark = AdjDevice.LogMark()
         Dim f = Initialize(PilcCT)
-        Assert.Contains("command 0x0080 started", AdjDevice.LogSince(mark))
+        ' The device was started afresh by the upload.
+        Assert.Contains("command 0x0080 started", AdjDevice.LogSince(0))
         Assert.Equal(New UShort() {5, 3}, AdjDevice.Regs(mCR_ADR, 2))
         Assert.Equal(113US, AdjDevice.Regs(CInt(m_dataTable.Rows(CInt(m_AbbrNameHashtable("LEV4")))("Adress")), 1)(0))
         Assert.Equal({True, False, False, True, False, False, False, True, False}, AdjButtons.Select(Function(b) b.Enabled))
