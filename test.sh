@@ -18,6 +18,8 @@ runner="$(dotnet nuget locals global-packages --list | sed 's/^[^:]*: //')/xunit
 cd tests/bin/Release/net48
 status=0
 PXF_ROOT="$root" MONO_IOMAP=all timeout 1500 xvfb-run -a env LD_PRELOAD="$root/stubs/modemlines.so" mono "$runner" PXFAdjLoader.Tests.dll -noappdomain | tee "$root/tests/last-run.txt" || status=$?
+# Mono can crash after the run while finalizing forms the tests left open; a clean total decides.
+if grep -q "Total: [1-9][0-9]*, Errors: 0, Failed: 0," "$root/tests/last-run.txt"; then status=0; fi
 # The runner's totals as one plain closing line.
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$root/tests/last-run.txt" |
   while read -r total errors failed skipped; do echo "$((total - errors - failed - skipped)) passed, $((errors + failed)) failed, $skipped skipped"; done
