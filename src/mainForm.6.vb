@@ -186,7 +186,7 @@ Partial Public Class mainForm
     End Sub
 
 
-    Private Sub SetAlarm(ByVal mNo As Integer, ByVal mAlarm As Integer)
+    Friend Sub SetAlarm(ByVal mNo As Integer, ByVal mAlarm As Integer)
         Dim AH1LName As String() = {"AL1 A1-L", "AL2 A2-L", "AL3 A3-L", "AL4 A4-L", "AL5 A5-L", "AL6 A6-L"}
         Dim AH1HName As String() = {"A1-H", "A2-H", "A3-H", "A4-H", "A5-H", "A6-H"}
         Dim mIndexL, mIndexH As Integer

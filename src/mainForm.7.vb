@@ -303,7 +303,7 @@ Partial Public Class mainForm
     End Sub
 
     ''' <summary>指定されたアイテムのテーブルを探す</summary>
-    Private Function CheckAlarm(ByVal mItem As Integer) As Integer
+    Friend Function CheckAlarm(ByVal mItem As Integer) As Integer
         'アラーム行格納用配列
         Dim aAlarm() As Integer = {ROW_A1TP, ROW_A2TP, ROW_A3TP, ROW_A4TP, ROW_A5TP, ROW_A6TP}
         Dim i As Integer
