@@ -532,7 +532,7 @@ Partial Public Class mainForm
 
             ' The path is relative, so the help file is looked up in a folder named by m_Language
             ' under the current directory and opened by the program registered for .mht files.
-            System.Diagnostics.Process.Start("" & m_Language & "\\" & "Help.mht")
+            System.Diagnostics.Process.Start(IO.Path.Combine(m_Language, "Help.mht"))
 
         Catch ex As Exception
             MessageOutPut(ex.Message, MessageOutNum)
