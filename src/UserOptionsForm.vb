@@ -1,6 +1,7 @@
 Public Class UserOptionsForm
 
     Private m_tFont As Font
+    Private m_tPrtFont As Font
 
     Public Sub New()
         ' 此调用是设计器所必需的。
@@ -41,11 +42,11 @@ Public Class UserOptionsForm
             .FontMustExist = True
             ' Only fixed-pitch faces are offered, so the print font is always monospaced.
             .FixedPitchOnly = True
-            .Font = m_prtNewFont
+            .Font = m_tPrtFont
             ' On Cancel the held font and its label stay as they were.
             If (.ShowDialog = DialogResult.OK) Then
-                m_prtNewFont = .Font
-                Me.PrtFontNameTextBox.Text = m_prtNewFont.Name + ", " & m_prtNewFont.SizeInPoints
+                m_tPrtFont = .Font
+                Me.PrtFontNameTextBox.Text = m_tPrtFont.Name + ", " & m_tPrtFont.SizeInPoints
             End If
         End With
 
@@ -85,6 +86,7 @@ Public Class UserOptionsForm
             ' The form's Font is bound to this setting with OnPropertyChanged, so forms bound the
             ' same way pick up the new font.
             .Font = m_tFont
+            m_prtNewFont = m_tPrtFont
             .prtFont = m_prtNewFont
         End With
         Me.Close()
@@ -99,6 +101,7 @@ Public Class UserOptionsForm
     Private Sub InitializeSettings()
 
         m_tFont = My.Settings.Font
+        m_tPrtFont = m_prtNewFont
     End Sub
 
 

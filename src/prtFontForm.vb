@@ -1,6 +1,7 @@
 Public Class prtFontForm
 
     Private m_rTextBox As RichTextBox
+    Private m_tFont As Font
 
     Public Sub New(ByVal rTextBox As RichTextBox)
         m_rTextBox = rTextBox
@@ -27,18 +28,19 @@ Public Class prtFontForm
         prtFontDiag.FontMustExist = True
         ' Limits the picker to fixed-pitch fonts.
         prtFontDiag.FixedPitchOnly = True
-        prtFontDiag.Font = m_prtNewFont
+        prtFontDiag.Font = m_tFont
 
         ' The working font changes only on OK; cancelling the picker keeps the earlier choice.
         If prtFontDiag.ShowDialog = Windows.Forms.DialogResult.OK Then
-            m_prtNewFont = prtFontDiag.Font
-            PrtFontNameTextBox.Text = m_prtNewFont.Name & ", " & m_prtNewFont.SizeInPoints
+            m_tFont = prtFontDiag.Font
+            PrtFontNameTextBox.Text = m_tFont.Name & ", " & m_tFont.SizeInPoints
         End If
 
     End Sub
 
     Private Sub Ok_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ok_Button.Click
         ' Nothing is written until here, so closing with Cancel discards any pick.
+        m_prtNewFont = m_tFont
         My.Settings.prtFont = m_prtNewFont
         m_rTextBox.Font = m_prtNewFont
         Me.Close()
@@ -49,6 +51,7 @@ Public Class prtFontForm
     End Sub
 
     Private Sub InitializeSettings()
+        m_tFont = m_prtNewFont
     End Sub
 
     Private Sub prtFontForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
