@@ -344,7 +344,8 @@ Partial Public Class mainForm
                             ParaArray = AttrString.Split(CChar(","))
                             If ParaArray(0).Equals("btn") Then
                                 ButtonCell = New DataGridViewButtonCell
-                                ButtonCell.FlatStyle = FlatStyle.Popup
+                                ' Mono's button cell throws on Popup (and keeps no flat style).
+                                If Type.GetType("Mono.Runtime") Is Nothing Then ButtonCell.FlatStyle = FlatStyle.Popup
                                 ButtonCell.Tag = ParaArray(1)
                                 .Item("Value", RowNum) = ButtonCell
                                 .Item("Value", RowNum).Value = getXMLComboItem(CInt(ParaArray(1)), CInt(m_dataTable.Rows(i).Item("PCValue")))

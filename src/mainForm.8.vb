@@ -518,10 +518,11 @@ Partial Public Class mainForm
                 ' And the enter the bounds
                 bounds.Inflate(-2, -2)
 
-                ' Draw the row number in the row headers bounds
+                ' Draw the row number in the row headers bounds (Mono leaves the inherited font
+                ' and colour empty, so the grid's own stand in)
                 TextRenderer.DrawText(e.Graphics, rowNO, _
-                    e.InheritedRowStyle.Font, bounds, _
-                    e.InheritedRowStyle.ForeColor, _
+                    If(e.InheritedRowStyle.Font, dgv.Font), bounds, _
+                    If(e.InheritedRowStyle.ForeColor.IsEmpty, dgv.ForeColor, e.InheritedRowStyle.ForeColor), _
                     TextFormatFlags.Right Or TextFormatFlags.VerticalCenter)
 
             End If
