@@ -1,4 +1,72 @@
-''' <summary>The parameter grid of mainForm.</summary>
+''' <summary>
+''' The parameter grid of mainForm. Under Mono it also stands in for the current cell's dirty
+''' state, which Mono keeps in a field it never sets: IsCurrentCellDirty stays False and
+''' CurrentCellDirtyStateChanged never comes, yet mainForm's CellValidating (typed values) and
+''' CurrentCellDirtyStateChanged (mask check boxes) handlers act only on a dirty cell. The .NET
+''' grid has no such field, so there none of this changes anything.
+''' </summary>
 Public Class DataGridViewEx
     Inherits DataGridView
+
+    Private Shared ReadOnly m_DirtyField As Reflection.FieldInfo = GetType(DataGridView).GetField("isCurrentCellDirty", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+    Private m_ValidatingDepth As Integer
+
+    Private Sub SetCurrentCellDirty(ByVal dirty As Boolean)
+        If m_DirtyField Is Nothing OrElse CBool(m_DirtyField.GetValue(Me)) = dirty Then Return
+        m_DirtyField.SetValue(Me, dirty)
+        OnCurrentCellDirtyStateChanged(EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Typing in a text cell or choosing in a list cell makes it dirty.</summary>
+    Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
+        MyBase.OnEditingControlShowing(e)
+        RemoveHandler e.Control.TextChanged, AddressOf EditingControl_Changed
+        AddHandler e.Control.TextChanged, AddressOf EditingControl_Changed
+        If TypeOf e.Control Is ComboBox Then
+            RemoveHandler CType(e.Control, ComboBox).SelectedIndexChanged, AddressOf EditingControl_Changed
+            AddHandler CType(e.Control, ComboBox).SelectedIndexChanged, AddressOf EditingControl_Changed
+        End If
+    End Sub
+
+    Private Sub EditingControl_Changed(ByVal sender As Object, ByVal e As EventArgs)
+        If IsCurrentCellInEditMode AndAlso Not Equals(CurrentCell.EditedFormattedValue, CurrentCell.FormattedValue) Then SetCurrentCellDirty(True)
+    End Sub
+
+    ''' <summary>Ticking a check box cell makes it dirty.</summary>
+    Protected Overrides Sub OnCellContentClick(ByVal e As DataGridViewCellEventArgs)
+        MyBase.OnCellContentClick(e)
+        If TypeOf CurrentCell Is DataGridViewCheckBoxCell AndAlso IsCurrentCellInEditMode Then SetCurrentCellDirty(True)
+    End Sub
+
+    ''' <summary>
+    ''' A validated cell is clean again. An EndEdit inside a CellValidating handler validates once
+    ''' more under Mono and finds the cell clean, as .NET does. Mono's CommitEdit stores the text it
+    ''' read before validating, so a value the handler wrote itself is put back afterwards.
+    ''' </summary>
+    Protected Overrides Sub OnCellValidating(ByVal e As DataGridViewCellValidatingEventArgs)
+        If m_DirtyField Is Nothing Then
+            MyBase.OnCellValidating(e)
+            Return
+        End If
+        m_ValidatingDepth += 1
+        Try
+            If m_ValidatingDepth > 1 Then SetCurrentCellDirty(False)
+            Dim cell As DataGridViewCell = CurrentCell
+            Dim before As Object = If(cell Is Nothing, Nothing, cell.Value)
+            MyBase.OnCellValidating(e)
+            If m_ValidatingDepth = 1 AndAlso Not e.Cancel AndAlso cell IsNot Nothing AndAlso Not Equals(before, cell.Value) Then
+                Dim written As Object = cell.Value
+                BeginInvoke(New MethodInvoker(Sub() cell.Value = written))
+            End If
+        Finally
+            m_ValidatingDepth -= 1
+        End Try
+        If m_ValidatingDepth = 0 Then SetCurrentCellDirty(False)
+    End Sub
+
+    Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
+        MyBase.OnCellEndEdit(e)
+        SetCurrentCellDirty(False)
+    End Sub
+
 End Class
