@@ -316,8 +316,9 @@ Public Class Report
 
             ' The file gets exactly what the text box shows, not a fresh build from the grid.
             streamWriteData = RichTextBox1.Text
-            ' The text box holds line ends as Lf, so they are written as CrLf for the text file.
-            streamWriteData = streamWriteData.Replace(vbLf, vbCrLf)
+            ' The text box holds line ends as Lf (Mono's as CrLf), so they are written as CrLf for
+            ' the text file.
+            streamWriteData = streamWriteData.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
 
             sw.Write(streamWriteData)
 
