@@ -213,6 +213,11 @@ Partial Public Class mainForm
             objMySettings.formW = Width
             objMySettings.formH = Height
             objMySettings.WDMax = RECVSENDWORD_MAX
+            ' Mono writes a setting still at its default as empty (the language list, fonts and
+            ' language would come back blank), so each one is set explicitly before saving.
+            For Each p As System.Configuration.SettingsProperty In objMySettings.Properties
+                objMySettings(p.Name) = objMySettings(p.Name)
+            Next
             objMySettings.Save()
         Catch ex As Exception
             MessageOutPut(ex.Message, AdjModule.MessageOutNum)
