@@ -532,7 +532,13 @@ Partial Public Class mainForm
 
             ' The path is relative, so the help file is looked up in a folder named by m_Language
             ' under the current directory and opened by the program registered for .mht files.
-            System.Diagnostics.Process.Start(IO.Path.Combine(m_Language, "Help.mht"))
+            ' Mono does not open a document itself (it refuses a file that is no program), so
+            ' there the desktop's opener is asked to.
+            If Type.GetType("Mono.Runtime") Is Nothing Then
+                System.Diagnostics.Process.Start(IO.Path.Combine(m_Language, "Help.mht"))
+            Else
+                System.Diagnostics.Process.Start("xdg-open", IO.Path.Combine(m_Language, "Help.mht"))
+            End If
 
         Catch ex As Exception
             MessageOutPut(ex.Message, MessageOutNum)
