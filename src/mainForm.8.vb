@@ -518,8 +518,7 @@ Partial Public Class mainForm
                 ' And the enter the bounds
                 bounds.Inflate(-2, -2)
 
-                ' Draw the row number in the row headers bounds (Mono leaves the inherited font
-                ' and colour empty, so the grid's own stand in)
+                ' Draw the row number in the row headers bounds
                 TextRenderer.DrawText(e.Graphics, rowNO, _
                     If(e.InheritedRowStyle.Font, dgv.Font), bounds, _
                     If(e.InheritedRowStyle.ForeColor.IsEmpty, dgv.ForeColor, e.InheritedRowStyle.ForeColor), _
