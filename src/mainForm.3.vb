@@ -454,6 +454,7 @@ Partial Public Class mainForm
             AddHandler DataGridView1.Resize, New System.EventHandler(AddressOf DataGridView1_Resize)
             AddHandler DataGridView1.GotFocus, New System.EventHandler(AddressOf DataGridView1_GotFocus)
             AddHandler DataGridView1.CurrentCellDirtyStateChanged, AddressOf Me.DataGridView1_CurrentCellDirtyStateChanged
+            AddHandler DataGridView1.ColumnWidthChanged, AddressOf DataGridView1_ColumnWidthChanged
             'データグリッドの選択を解除する
             DataGridView1.CurrentCell = DataGridView1(3, 0)
             ActiveControl = DataGridView1
