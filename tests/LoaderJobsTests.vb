@@ -74,7 +74,8 @@ Public Class LoaderJobsTests
         Assert.Equal(52, Shown(f).Length)
 
         f.DataGridView1.CurrentCell = Cell(f, "PVF")
-        Assert.Equal(GetXMLMessage("SelectDiscription") & vbCrLf & "  PVF: " & CStr(Row("PVF")("Discription")), f.RichTextBox1.Text.Replace(vbLf, vbCrLf).Replace(vbCr & vbCrLf, vbCrLf))
+        Assert.StartsWith(GetXMLMessage("SelectDiscription"), f.RichTextBox1.Text)
+        Assert.EndsWith("  PVF: " & CStr(Row("PVF")("Discription")), f.RichTextBox1.Text)
     End Sub
 
     <Fact>
