@@ -2,8 +2,9 @@
 ''' The parameter grid of mainForm. Under Mono it also stands in for the current cell's dirty
 ''' state, which Mono keeps in a field it never sets: IsCurrentCellDirty stays False and
 ''' CurrentCellDirtyStateChanged never comes, yet mainForm's CellValidating (typed values) and
-''' CurrentCellDirtyStateChanged (mask check boxes) handlers act only on a dirty cell. The .NET
-''' grid has no such field, so there none of this changes anything.
+''' CurrentCellDirtyStateChanged (mask check boxes) handlers act only on a dirty cell. Mono also
+''' repaints no cell whose colour alone changed, so after an edit or a click the grid is repainted.
+''' The .NET grid has no such field, so there none of this changes anything.
 ''' </summary>
 Public Class DataGridViewEx
     Inherits DataGridView
@@ -36,6 +37,7 @@ Public Class DataGridViewEx
     Protected Overrides Sub OnCellContentClick(ByVal e As DataGridViewCellEventArgs)
         MyBase.OnCellContentClick(e)
         If TypeOf CurrentCell Is DataGridViewCheckBoxCell AndAlso IsCurrentCellInEditMode Then SetCurrentCellDirty(True)
+        If m_DirtyField IsNot Nothing Then Invalidate()
     End Sub
 
     ''' <summary>
@@ -61,7 +63,10 @@ Public Class DataGridViewEx
         Finally
             m_ValidatingDepth -= 1
         End Try
-        If m_ValidatingDepth = 0 Then SetCurrentCellDirty(False)
+        If m_ValidatingDepth = 0 Then
+            SetCurrentCellDirty(False)
+            Invalidate()
+        End If
     End Sub
 
     Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
