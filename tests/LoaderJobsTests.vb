@@ -132,7 +132,7 @@ Public Class LoaderJobsTests
         Enter(f, "tIM1", "1.75")
         Assert.Equal(125L, PC("tIM1"))
 
-        ' dSP1 bit n set leaves the mask box of its row (P 0, i 1, d 2) clear; a tick clears it.
+        ' Bit n of dSP1 is set while the mask box of its row (P 0, i 1, d 2) is clear; a tick flips it.
         Enter(f, "dSP1", "0002")
         Assert.Equal({True, False, True}, {CBool(Cell(f, "P", "Mask").Value), CBool(Cell(f, "i", "Mask").Value), CBool(Cell(f, "d", "Mask").Value)})
         Dim tick = Sub(abbr As String)
