@@ -43,6 +43,20 @@ Partial Public Class TestDoForm
             {GroupBox104, GroupBox103, GroupBox102, GroupBox101, _
              GroupBox100, GroupBox99, GroupBox98, GroupBox97}
 
+        ' The command and kind come from the test row; CHECK n sends pattern n of m_DoTable, whose
+        ' LEDj/OUTj columns are the expected states (1 On/Short, 0 Off/Open) of Do j for cell
+        ' (j - 1) * 8 + n - 1.
+        mCMD = ChgDBItemToInt(m_TestTable.Rows(TestIndex).Item("ACMD"))
+        mKind = ChgDBItemToUShort(m_TestTable.Rows(TestIndex).Item("AKIND"))
+        ReDim mPArM1(7), mLEDJudge(23), mOUTJudge(23)
+        For i = 0 To 7
+            mPArM1(i) = ChgDBItemToUShort(m_DoTable.Rows(i).Item("PARM"))
+            For j = 0 To 2
+                mLEDJudge((j * 8) + i) = ChgDBItemToInt(m_DoTable.Rows(i).Item("LED" & (j + 1)))
+                mOUTJudge((j * 8) + i) = ChgDBItemToInt(m_DoTable.Rows(i).Item("OUT" & (j + 1)))
+            Next
+        Next
+
         ' Test 15 covers Do4 to Do6, so the row labels change and the count comes from
         ' GetDoNum(11) instead of GetDoNum(9).
         If TestIndex = 15 Then
@@ -127,7 +141,7 @@ Partial Public Class TestDoForm
     ''' Sends the clear command that ends the controller's test mode, then closes the form whether
     ''' or not the command succeeded.
     ''' </summary>
-    Private Sub EndBtn_Click(sender As Object, e As EventArgs)
+    Private Sub EndBtn_Click(sender As Object, e As EventArgs) Handles BtnEnd.Click
         ' Set before Me.Close so that the FormClosed handler does not send the clear command a
         ' second time.
         mCloseFlag = True
@@ -173,7 +187,7 @@ Partial Public Class TestDoForm
     ''' <summary>
     ''' Shows and fills results only for enabled cells; results in disabled cells stay hidden.
     ''' </summary>
-    Private Sub BtnJudge_Click(sender As Object, e As EventArgs)
+    Private Sub BtnJudge_Click(sender As Object, e As EventArgs) Handles BtnJudge.Click
         Dim i As Integer
         Dim j As Integer
         Dim mIndex As Integer
@@ -267,35 +281,35 @@ Partial Public Class TestDoForm
     ''' <summary>
     ''' Buttons 1 to 8 map to columns 0 to 7.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         BtnCheck_Click(0)
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         BtnCheck_Click(1)
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         BtnCheck_Click(2)
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         BtnCheck_Click(3)
     End Sub
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs)
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         BtnCheck_Click(4)
     End Sub
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         BtnCheck_Click(5)
     End Sub
 
-    Private Sub Button7_Click(sender As Object, e As EventArgs)
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         BtnCheck_Click(6)
     End Sub
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs)
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         BtnCheck_Click(7)
     End Sub
 

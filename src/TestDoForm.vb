@@ -1,4 +1,3 @@
-Imports static_bd
 Imports System.Drawing.Printing
 
 Partial Public Class TestDoForm
@@ -20,6 +19,21 @@ Partial Public Class TestDoForm
     Friend WithEvents BtnJudge As System.Windows.Forms.Button
 
     Private m_tFont As System.Drawing.Font
+
+    Public Sub New()
+        InitializeComponent()
+        InitializeSettings()
+        ResetControlValues()
+    End Sub
+
+    Private Sub ResetControlValues()
+        Me.Icon = My.Resources.PXFLoader
+        Me.Font = m_newFont
+    End Sub
+
+    Private Sub InitializeSettings()
+        m_tFont = My.Settings.Font
+    End Sub
 
     ''' <summary>
     ''' Six panels each hold eight group boxes with two radio buttons each. That gives 48 two-way
@@ -358,11 +372,11 @@ Partial Public Class TestDoForm
     Dim mRUTGroupBox() As GroupBox
     Dim mCheckButton() As Button
     Dim mTitGroupBox() As GroupBox
-    '判定結果用 1=OK; 2=NG; 0=Check無し 
+    ' Expected answer per cell, as getOption reads it: 1 = On (Short), 0 = Off (Open).
     Dim mLEDJudge() As Integer
     ''' <summary>
     ''' This array uses the same codes as mLEDJudge. ReDim without Preserve sets every element to
-    ''' zero, so a newly sized array reads as all unchecked.
+    ''' zero, so a newly sized array expects all Off/Open.
     ''' </summary>
     Dim mOUTJudge() As Integer
     Dim mInit As Integer
