@@ -1,34 +1,3 @@
-Imports System.Diagnostics
-
-''' <summary>The device stand-in (stubs/) on a link of its own, started once for the Test tab tests.</summary>
-Public Class TestTabDevice
-    Implements IDisposable
-
-    Public Const Link As String = "/dev/ttyUSB46"
-    Private Shared ReadOnly Stubs As String =
-        IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
-
-    Public Sub New()
-        Script("stop-device.sh")
-        Script("start-device.sh", "--delay", "50")
-    End Sub
-
-    Private Shared Sub Script(ParamArray args() As String)
-        Dim psi As New ProcessStartInfo("/bin/bash", IO.Path.Combine(Stubs, args(0)) & " " & String.Join(" ", args.Skip(1))) With {.UseShellExecute = False}
-        psi.EnvironmentVariables("PXFDEV_LINK") = Link
-        psi.EnvironmentVariables("PXFDEV_PTY") = "/tmp/pxfdev-testtab-pty"
-        psi.EnvironmentVariables("PXFDEV_RUN") = "/tmp/pxfdev-testtab"
-        Using p = Process.Start(psi)
-            p.WaitForExit()
-        End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If m_mainForm IsNot Nothing AndAlso m_mainForm.SerialPort1.IsOpen Then m_mainForm.SerialPort1.Close()
-        Script("stop-device.sh")
-    End Sub
-End Class
-
 ''' <summary>
 ''' The Test tab as an operator runs it: AdjModule's Test*Click opens the test window of row
 ''' TestIndex of m_TestTable, its buttons drive the stand-in through the command block
@@ -36,12 +5,11 @@ End Class
 ''' </summary>
 <Collection("UI")>
 Public Class TestTabTests
-    Implements IClassFixture(Of TestTabDevice)
 
-    Public Sub New(device As TestTabDevice)
-        TestSupport.OpenLoader()
+    Public Sub New()
+        If m_mainForm Is Nothing OrElse m_mainForm.IsDisposed Then OpenLoader()
         If m_AdjMainForm Is Nothing Then m_AdjMainForm = New AdjmainForm()
-        m_sendMBC.portNo = TestTabDevice.Link
+        m_sendMBC.portNo = DevicePort
     End Sub
 
     Private Shared Function Reg(addr As Integer, Optional count As Integer = 1) As UShort()
@@ -60,12 +28,12 @@ Public Class TestTabTests
 
     <Fact>
     Public Sub RelayTestDrivesOutputJudgesAndEndRestoresCycle()
-        SetReg(40011, 30)
+        SetReg(40307, 30)
         TestRSO12Click(0)
         Dim f = Opened(Of TestRLForm)()
         f.Btn100.PerformClick()
         Assert.Equal(New UShort() {1, 4}, Reg(49502, 2))
-        Assert.Equal(TEST_TC, Reg(40011)(0))
+        Assert.Equal(TEST_TC, Reg(40307)(0))
         f.rbLEDOFFO0.Checked = True : f.rbCOPENO0.Checked = True
         f.rbLEDONO100.Checked = True : f.rbCOPENO100.Checked = True
         f.BtnJudge.PerformClick()
@@ -73,7 +41,7 @@ Public Class TestTabTests
         f.BtnEnd.PerformClick()
         Assert.True(f.IsDisposed)
         Assert.Equal(New UShort() {0, 0}, Reg(49502, 2))
-        Assert.Equal(30US, Reg(40011)(0))
+        Assert.Equal(30US, Reg(40307)(0))
     End Sub
 
     <Fact>
@@ -139,15 +107,15 @@ Public Class TestTabTests
 
     <Fact>
     Public Sub TitleBarCloseEndsTestModeEvenAfterAnEarlierEnd()
-        SetReg(40012, 20)
+        SetReg(40308, 20)
         mCloseFlag = True
         TestRSO12Click(4)
         Dim rl = Opened(Of TestRLForm)()
         rl.Btn0.PerformClick()
         Assert.Equal(New UShort() {2, 0}, Reg(49502, 2))
-        Assert.Equal(TEST_TC, Reg(40012)(0))
+        Assert.Equal(TEST_TC, Reg(40308)(0))
         rl.Close()
-        Assert.Equal(20US, Reg(40012)(0))
+        Assert.Equal(20US, Reg(40308)(0))
         Assert.Equal(0US, Reg(49502)(0))
 
         g_Pilc.m_pilc(9) = "1"
