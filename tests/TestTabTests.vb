@@ -12,12 +12,8 @@ Public Class TestTabTests
         m_sendMBC.portNo = DevicePort
     End Sub
 
-    ''' <summary>Closes the port, and finalizes the closed windows while the display is still
-    ''' there (Mono's finalizers of undisposed controls throw once it is gone).</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         If m_mainForm.SerialPort1.IsOpen Then m_mainForm.SerialPort1.Close()
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
     End Sub
 
     Private Shared Function Reg(addr As Integer, Optional count As Integer = 1) As UShort()
