@@ -184,40 +184,41 @@ Module AdjModule
         TestIndex = n
         mCloseFlag = False
         Dim mTitle As String = ChgDBItemToString(m_TestTable.Rows(n).Item("ATITLE"))
-        Dim mReport As String = DiCheck(mTitle, Function(msg) MsgBox(msg, MsgBoxStyle.OkCancel Or MsgBoxStyle.Information, mTitle) = MsgBoxResult.Ok)
-        If mReport <> "" Then MsgBox(mReport, MsgBoxStyle.Information, mTitle)
+        DiCheck(mTitle, Function(msg) MsgBox(msg, MsgBoxStyle.OkCancel Or MsgBoxStyle.Information, mTitle) = MsgBoxResult.Ok, _
+                Sub(msg) MsgBox(msg, MsgBoxStyle.Information, mTitle))
     End Sub
 
     ''' <summary>
     ''' The Di check beneath TestDIClick: starts the Di test mode (ACMD/AKIND of row TestIndex),
     ''' then for each row of m_DiTable asks through <paramref name="ask"/> (False stops), reads the
-    ''' input-state register DIADR and judges OK when bit DIBIT is set. Test mode is cleared at the
-    ''' end. Returns one "name : OK/NG" line per input asked, or the failure text.
+    ''' input-state register DIADR and judges OK when bit DIBIT is set; reports one "name : OK/NG"
+    ''' line per input asked (or the failure) through <paramref name="report"/>, then clears test mode.
     ''' </summary>
-    Public Function DiCheck(ByVal caption As String, ByVal ask As Func(Of String, Boolean)) As String
+    Public Sub DiCheck(ByVal caption As String, ByVal ask As Func(Of String, Boolean), ByVal report As Action(Of String))
         Dim mRow As DataRow = m_TestTable.Rows(TestIndex)
         Dim ReadWordData(0) As UShort
         Dim mReport As String = ""
         Try
             If Not SendTestCommand(ChgDBItemToInt(mRow.Item("ACMD")), ChgDBItemToInt(mRow.Item("AKIND")), 0, 0, caption) Then
-                Return "Failed to start Di testing mode."
+                mReport = "Failed to start Di testing mode."
+            Else
+                For Each mDi As DataRow In m_DiTable.Rows
+                    Dim mName As String = ChgDBItemToString(mDi.Item("DINAME"))
+                    If Not ask("Close " & mName & " (others open) and press OK.") Then Exit For
+                    Dim mJudge As String = "NG"
+                    If ReadModBusValue(1, ChgDBItemToInt(mDi.Item("DIADR")), 1, ReadWordData) AndAlso _
+                        (ReadWordData(0) And ChgDBItemToInt(mDi.Item("DIBIT"))) <> 0 Then mJudge = "OK"
+                    mReport = mReport & mName & " : " & mJudge & vbCrLf
+                Next
             End If
-            For Each mDi As DataRow In m_DiTable.Rows
-                Dim mName As String = ChgDBItemToString(mDi.Item("DINAME"))
-                If Not ask("Close " & mName & " (others open) and press OK.") Then Exit For
-                Dim mJudge As String = "NG"
-                If ReadModBusValue(1, ChgDBItemToInt(mDi.Item("DIADR")), 1, ReadWordData) AndAlso _
-                    (ReadWordData(0) And ChgDBItemToInt(mDi.Item("DIBIT"))) <> 0 Then mJudge = "OK"
-                mReport = mReport & mName & " : " & mJudge & vbCrLf
-            Next
+            If mReport <> "" Then report(mReport)
         Catch ex As Exception
-            mReport = mReport & ex.Message
+            MessageOutPut(m_AdjMainForm.CommunicationResult, caption, ex.Message, 3)
         Finally
             mCloseFlag = True
             SendTestCommandClear(caption)
         End Try
-        Return mReport
-    End Function
+    End Sub
 
     ''' <summary>
     ''' OUT button of TestRLForm/TestCVForm. The first press in a window (mInit still -1) keeps

@@ -64,18 +64,22 @@ Public Class TestTabTests
     End Sub
 
     <Fact>
-    Public Sub DiCheckAsksEachInputAndJudgesItsBit()
+    Public Sub DiCheckAsksEachInputJudgesItsBitAndReportsBeforeClearing()
         TestIndex = 13
         Dim asked As Integer = 0
-        Dim report = DiCheck("Di", Function(msg)
-                                       asked += 1
-                                       Assert.Contains("Di" & asked, msg)
-                                       Assert.Equal(New UShort() {1, 0}, Reg(49502, 2))
-                                       If asked = 5 Then Return False
-                                       ' The operator closes each input but leaves Di3 open.
-                                       SetReg(49505, If(asked = 3, 0, 1 << (asked - 1)))
-                                       Return True
-                                   End Function)
+        Dim report As String = Nothing
+        DiCheck("Di", Function(msg)
+                          asked += 1
+                          Assert.Contains("Di" & asked, msg)
+                          If asked = 5 Then Return False
+                          ' The operator closes each input but leaves Di3 open.
+                          SetReg(49505, If(asked = 3, 0, 1 << (asked - 1)))
+                          Return True
+                      End Function,
+                Sub(msg)
+                    report = msg
+                    Assert.Equal(New UShort() {1, 0}, Reg(49502, 2))
+                End Sub)
         Assert.Equal("Di1 : OK" & vbCrLf & "Di2 : OK" & vbCrLf & "Di3 : NG" & vbCrLf & "Di4 : OK" & vbCrLf, report)
         Assert.Equal(0US, Reg(49502)(0))
         Assert.True(mCloseFlag)
