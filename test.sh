@@ -13,11 +13,11 @@ fi
 dotnet build -c Release tests/PXFAdjLoader.Tests.vbproj
 stubs/stop-device.sh >/dev/null 2>&1 || true
 stubs/start-device.sh
-trap '"$root/stubs/stop-device.sh" >/dev/null 2>&1 || true' EXIT
+trap 'stubs/stop-device.sh >/dev/null 2>&1 || true' EXIT
 runner="$(dotnet nuget locals global-packages --list | sed 's/^[^:]*: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 cd tests/bin/Release/net48
 status=0
-PXF_ROOT="$root" MONO_IOMAP=all timeout 1500 xvfb-run -a env LD_PRELOAD="$root/stubs/modemlines.so" mono "$runner" PXFAdjLoader.Tests.dll -noappdomain | tee "$root/tests/last-run.txt" || status=$?
+PXF_ROOT="$root" MONO_IOMAP=all timeout 1500 xvfb-run -a env LD_PRELOAD="$root/stubs/modemlines.so" mono "$runner" PXFAdjLoader.Tests.dll | tee "$root/tests/last-run.txt" || status=$?
 # The runner's totals as one plain closing line.
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$root/tests/last-run.txt" |
   while read -r total errors failed skipped; do echo "$((total - errors - failed - skipped)) passed, $((errors + failed)) failed, $skipped skipped"; done
