@@ -59,6 +59,16 @@ Public Class AdjCTForm
     Private ReadWordData(128) As UInt16
     Private mPicture() As PictureBox
 
+    ''' <summary>The input this form adjusts and its ZERO and SPAN instructions (AdjPFBForm gives its own).</summary>
+    Protected Overridable Function AdjustTexts() As String()
+        Return {"CT", "Input 3mA to measuring value input terminal and press OK.", "Input 120mA to measuring value input terminal and press OK."}
+    End Function
+
+    ''' <summary>The step codes written to 49502 for ZERO and SPAN.</summary>
+    Protected Overridable Function StepCodes() As Integer()
+        Return {40, 41}
+    End Function
+
     Private Sub SpecForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = CStr(m_AdjTable.Rows(AdjIndex)("ATITLE") + " adjustment")
@@ -75,13 +85,14 @@ Public Class AdjCTForm
             strIn = "AMSG12"
         End If
         strIn = CStr(m_AdjTable.Rows(AdjIndex)(strIn))
-        strMsg = "CT input ZERO adjustment." + ControlChars.CrLf
-        strMsg += "Input 3mA to measuring value input terminal and press OK." + ControlChars.CrLf
+        Dim texts() As String = AdjustTexts()
+        strMsg = texts(0) + " input ZERO adjustment." + ControlChars.CrLf
+        strMsg += texts(1) + ControlChars.CrLf
         strMsg += "Input terminal " + strIn + ControlChars.CrLf
         LblStep1Msg.Text = strMsg
 
-        strMsg = "CT input SPAN adjustment." + ControlChars.CrLf
-        strMsg += "Input 120mA to measuring value input terminal and press OK." + ControlChars.CrLf
+        strMsg = texts(0) + " input SPAN adjustment." + ControlChars.CrLf
+        strMsg += texts(2) + ControlChars.CrLf
         strMsg += "Input terminal " + strIn + ControlChars.CrLf
         LblStep2Msg.Text = strMsg
         PictureBox1.BackColor = Color.Wheat
@@ -95,7 +106,7 @@ Public Class AdjCTForm
         Dim res As Boolean
         Dim wrd As UInt16
         Dim mEndFlag As Boolean = False
-        Dim mSendData() As Integer = New Integer(1) {40, 41}
+        Dim mSendData() As Integer = StepCodes()
 
         Try
             ' The first press only highlights the first step and relabels the button. No command
@@ -124,7 +135,7 @@ Public Class AdjCTForm
                 Return
             End If
 
-            ' pIndex 0 sends 40 for the zero step, pIndex 1 sends 41 for the span step.
+            ' pIndex 0 sends the zero step's code (40 for CT), pIndex 1 the span step's (41).
             sendWordData(0) = CUShort(mSendData(pIndex))
             ' Order per step: clear test mode, write the step code to 49502, write 1 to 49501,
             ' then wait on 49501. Any failure stops the step and leaves pIndex unchanged, so the
@@ -166,7 +177,7 @@ Public Class AdjCTForm
             SetPicturePos(pIndex, mPicture)
 
             If mEndFlag Then
-                MessageBox.Show("CT adjustment completed.", Me.Text, MessageBoxButtons.OK)
+                MessageBox.Show(AdjustTexts()(0) + " adjustment completed.", Me.Text, MessageBoxButtons.OK)
                 ' Set before Close so FormClosed does not send the reset again after a completed
                 ' adjustment.
                 mCloseFlag = True
