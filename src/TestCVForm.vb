@@ -202,7 +202,7 @@ Public Class TestCVForm
         End Select
 
         ' Inclusive tolerance: a deviation exactly equal to mACC still counts as OK.
-        If Math.Abs(mValue - mTarget) <= mACC Then
+        If Math.Abs(CDec(mValue) - CDec(mTarget)) <= CDec(mACC) Then
             mLabel.Text = "OK" : mLabel.ForeColor = Color.Blue
         Else
             mLabel.Text = "NG" : mLabel.ForeColor = Color.Red

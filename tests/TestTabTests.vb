@@ -56,7 +56,7 @@ Public Class TestTabTests
         Assert.Equal(New UShort() {1, 2}, Reg(49502, 2))
         f.Btn100.PerformClick()
         Assert.Equal(4US, Reg(49503)(0))
-        f.O0.Text = "4.05" : f.O50.Text = "12.2" : f.O100.Text = ""
+        f.O0.Text = "3.9" : f.O50.Text = "12.2" : f.O100.Text = ""
         f.BtnJudge.PerformClick()
         Assert.Equal({"OK", "NG", "NG"}, {f.J0.Text, f.J50.Text, f.J100.Text})
         f.BtnEnd.PerformClick()
