@@ -564,7 +564,7 @@ Public Class AdjmainForm
 
 
     Private Sub cmbPortName_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles cmbPortName.Click
+            Handles cmbPortName.Click, cmbPortName.DropDown
         Try
             SetSerialPortName(0)
         Catch ex As Exception

@@ -194,22 +194,10 @@ Partial Public Class mainForm
             objMySettings.gridC3 = gridColumnWidth(3)
             objMySettings.gridC4 = gridColumnWidth(4)
             objMySettings.gridC5 = gridColumnWidth(5)
-            If ToolStripMenuItemBR9600.Checked Then
-                objMySettings.Baudrate = 9600
-            ElseIf ToolStripMenuItemBR19200.Checked Then
-                objMySettings.Baudrate = 19200
-            ElseIf ToolStripMenuItemBR115k.Checked Then
-                objMySettings.Baudrate = 115200
-            Else
-                objMySettings.Baudrate = 38400
-            End If
-            If ToolStripMenuItemPTEven.Checked Then
-                objMySettings.Parity = 2
-            ElseIf ToolStripMenuItemPTOdd.Checked Then
-                objMySettings.Parity = 1
-            Else
-                objMySettings.Parity = 0
-            End If
+            ' The port always opens at 38400 8N1, so these are saved as fixed values, as the
+            ' adjustment window saves them.
+            objMySettings.Baudrate = 38400
+            objMySettings.Parity = 0
             objMySettings.formW = Width
             objMySettings.formH = Height
             objMySettings.WDMax = RECVSENDWORD_MAX

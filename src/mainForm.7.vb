@@ -428,7 +428,7 @@ Partial Public Class mainForm
 #Region "ポート"
 
 
-    Private Sub cmbPortName_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPortName.Click
+    Private Sub cmbPortName_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPortName.Click, cmbPortName.DropDown
 
 #If debug Then
         MessageOutPut("Start", PRGInf)

@@ -101,9 +101,9 @@ Public Class AdjustmentTests
                                                        Application.DoEvents()
                                                    End Sub))
         End If
-        ' The operator's port choice: the list is refreshed when the box is clicked.
+        ' The operator's port choice: the list is refreshed when it is opened.
         Dim f = m_AdjMainForm
-        Click(f, "cmbPortName_Click")
+        CallPrivate(f.cmbPortName, "OnDropDown", EventArgs.Empty)
         f.cmbPortName.SelectedIndex = -1
         f.cmbPortName.SelectedItem = DevicePort
         Return f

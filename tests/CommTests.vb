@@ -94,10 +94,18 @@ Public Class CommTests
         Row("tF")("PCValue") = 88
         Dim multi As New MultiStation(f)
         multi.Show()
+        ' Each SEL box is ticked by a mouse click on it, and the focus then moves to Download, so
+        ' the count comes from the window's own validation of the ticks.
+        Dim g = multi.DataGridView1
         For Each station In {1, 2, 3}
-            multi.DataGridView1.Item("SEL", station - 1).Value = True
+            Dim box = g.GetCellDisplayRectangle(0, station - 1, False)
+            Dim press As New MouseEventArgs(MouseButtons.Left, 1, box.X + box.Width \ 2, box.Y + box.Height \ 2, 0)
+            CallPrivate(g, "OnMouseDown", press)
+            CallPrivate(g, "OnMouseUp", press)
+            CallPrivate(g, "OnMouseClick", press)
         Next
-        multi.SelectStationNum.Text = "3"
+        multi.ActiveControl = multi.BtnDownLoad
+        Assert.Equal("3", multi.SelectStationNum.Text)
         Using New BoxAnswerer(DialogResult.Yes)
             Click(multi, "BtnDownLoad_Click")
         End Using
@@ -113,7 +121,9 @@ Public Class CommTests
     <Fact>
     Public Sub PortListBaudParityAndCommunicationReset()
         Dim f = OpenLoader()
-        Click(f, "cmbPortName_Click")
+        ' Opening the list refreshes it (Mono's ToolStripComboBox raises no Click).
+        f.cmbPortName.Items.Clear()
+        CallPrivate(f.cmbPortName, "OnDropDown", EventArgs.Empty)
         Assert.Contains(DevicePort, f.cmbPortName.Items.Cast(Of String)())
         f.cmbPortName.SelectedItem = DevicePort
         Assert.Equal(DevicePort, m_sendMBC.portNo)

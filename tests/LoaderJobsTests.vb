@@ -340,11 +340,15 @@ Public Class LoaderJobsTests
             GetType(UserOptionsForm).GetField("m_tFont", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(opt, picked)
             Click(opt, "Ok_Button_Click")
             f.Width = 900
+            Click(f, "ToolStripMenuItemBR9600_Click")
+            Click(f, "ToolStripMenuItemPTEven_Click")
             Click(f, "ExitToolStripMenuItem_Click")
             ' Mono writes a setting still at its default as empty; none is left so.
             Assert.DoesNotContain(Settings.PropertyValues.Cast(Of Configuration.SettingsPropertyValue)(), Function(p) p.UsingDefaultValue)
             Settings.Reload()
             Assert.Equal({"Japanese", picked.Name, "900"}, {Settings.Language, Settings.Font.Name, CStr(Settings.formW)})
+            ' The port always opens at 38400 8N1, which the next start ticks alone.
+            Assert.Equal({38400L, 0L}, {Settings.Baudrate, CLng(Settings.Parity)})
             Assert.Equal(languages, {Settings.Language1, Settings.Language2, Settings.Language3})
         Finally
             m_mainForm = Nothing
