@@ -10,7 +10,27 @@ Public Class DataGridViewEx
     Inherits DataGridView
 
     Private Shared ReadOnly m_DirtyField As Reflection.FieldInfo = GetType(DataGridView).GetField("isCurrentCellDirty", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+    Private Shared ReadOnly m_VScrollHandler As Reflection.MethodInfo = GetType(DataGridView).GetMethod("OnVScrollBarScroll", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
     Private m_ValidatingDepth As Integer
+
+    ''' <summary>
+    ''' Mono only stores the row it is given here, and it scrolls to a new current cell by the
+    ''' heights of all rows in between, hidden ones too, so after a block's rows were filtered the
+    ''' view began at a later row or came up empty. Here the scroll bar is set to the height of the
+    ''' visible rows above that row, and Mono's own scroll handler shows the rows from there.
+    ''' </summary>
+    Public Shadows Property FirstDisplayedScrollingRowIndex() As Integer
+        Get
+            Return MyBase.FirstDisplayedScrollingRowIndex
+        End Get
+        Set(ByVal value As Integer)
+            MyBase.FirstDisplayedScrollingRowIndex = value
+            If m_VScrollHandler Is Nothing Then Return
+            Dim top As Integer = Rows.Cast(Of DataGridViewRow)().Take(value).Where(Function(r) r.Visible).Sum(Function(r) r.Height)
+            VerticalScrollBar.Value = Math.Min(top, VerticalScrollBar.Maximum)
+            m_VScrollHandler.Invoke(Me, New Object() {Me, New ScrollEventArgs(ScrollEventType.ThumbPosition, VerticalScrollBar.Value)})
+        End Set
+    End Property
 
     Private Sub SetCurrentCellDirty(ByVal dirty As Boolean)
         If m_DirtyField Is Nothing OrElse CBool(m_DirtyField.GetValue(Me)) = dirty Then Return

@@ -549,8 +549,9 @@ Partial Public Class mainForm
             If FirstFoundFlag Then
                 If DataGridView1.RowCount > 0 Then
                     DataGridView1.Rows(MinFoundRow).Cells("Value").Selected = True
-                    ' Selection moves to the Value cell of the first visible row.
+                    ' Selection moves to the Value cell of the first visible row, shown at the top.
                     DataGridView1.CurrentCell = DataGridView1(3, MinFoundRow)
+                    DataGridView1.FirstDisplayedScrollingRowIndex = MinFoundRow
                 Else
                     RichTextBox1.Text = ""
                 End If

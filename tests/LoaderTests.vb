@@ -19,6 +19,16 @@ Public Class LoaderTests
         Assert.Equal("Alarm", GetBlockName("04"))
         tree.SelectedNode = blocks.First(Function(n) n.Text = "Control")
         Assert.Equal(6, f.DataGridView1.Rows.Cast(Of DataGridViewRow)().Count(Function(r) r.Visible))
+
+        ' A block low in the list, chosen after the All view was scrolled to its end, is displayed
+        ' whole from its first row.
+        Click(f, "ToolStripMenuItemAllList_Click")
+        f.DataGridView1.CurrentCell = f.DataGridView1(3, f.DataGridView1.RowCount - 1)
+        f.DataGridView1.Refresh()
+        tree.SelectedNode = blocks.First(Function(n) n.Text = "Alarm").Nodes(0)
+        f.DataGridView1.Refresh()
+        Dim displayed = f.DataGridView1.Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Visible AndAlso r.Displayed)
+        Assert.Equal({"A1tP", "A2tP", "A3tP", "A4tP", "A5tP", "A6tP"}, displayed.Select(Function(r) CStr(r.Cells("AbbrName").Value)).ToArray())
     End Sub
 
 End Class
