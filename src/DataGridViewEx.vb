@@ -1,8 +1,9 @@
 ''' <summary>
-''' The parameter grid of mainForm. Under Mono it also stands in for the current cell's dirty
-''' state, which Mono keeps in a field it never sets: IsCurrentCellDirty stays False and
-''' CurrentCellDirtyStateChanged never comes, yet mainForm's CellValidating (typed values) and
-''' CurrentCellDirtyStateChanged (mask check boxes) handlers act only on a dirty cell. Mono also
+''' The parameter grid of mainForm and MultiStation's station grid. Under Mono it also stands in
+''' for the current cell's dirty state, which Mono keeps in a field it never sets:
+''' IsCurrentCellDirty stays False and CurrentCellDirtyStateChanged never comes, yet the
+''' CellValidating (typed values, station ticks) and mainForm's CurrentCellDirtyStateChanged (mask
+''' check boxes) handlers act only on a dirty cell. Mono also
 ''' repaints no cell whose colour alone changed, so after an edit or a click the grid is repainted.
 ''' The .NET grid has no such field, so there none of this changes anything.
 ''' </summary>
