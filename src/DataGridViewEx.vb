@@ -12,6 +12,7 @@ Public Class DataGridViewEx
 
     Private Shared ReadOnly m_DirtyField As Reflection.FieldInfo = GetType(DataGridView).GetField("isCurrentCellDirty", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
     Private Shared ReadOnly m_VScrollHandler As Reflection.MethodInfo = GetType(DataGridView).GetMethod("OnVScrollBarScroll", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+    Private Shared ReadOnly m_FirstRowField As Reflection.FieldInfo = GetType(DataGridView).GetField("first_row_index", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
     Private m_ValidatingDepth As Integer
 
     ''' <summary>
@@ -32,6 +33,33 @@ Public Class DataGridViewEx
             m_VScrollHandler.Invoke(Me, New Object() {Me, New ScrollEventArgs(ScrollEventType.ThumbPosition, VerticalScrollBar.Value)})
         End Set
     End Property
+
+    ''' <summary>
+    ''' The same holds when a key (Return, Down, Up ...) moves the current cell under Mono. Mono also
+    ''' moves Up onto the row above even when it is hidden, then back down to the next visible row,
+    ''' and clears the current cell when Down or Return finds no visible row below. So in a list whose
+    ''' rows are not next to each other Up goes to the visible row above, the last row stays current,
+    ''' and the view keeps its first row or scrolls the least that shows the current row whole.
+    ''' </summary>
+    Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+        If m_VScrollHandler Is Nothing OrElse CurrentCell Is Nothing Then Return MyBase.ProcessDataGridViewKey(e)
+        Dim cell As DataGridViewCell = CurrentCell
+        Dim first As Integer = CInt(m_FirstRowField.GetValue(Me))
+        Dim visible = Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Visible)
+        Dim above As DataGridViewRow = visible.LastOrDefault(Function(r) r.Index < cell.RowIndex)
+        Dim processed As Boolean = e.KeyData = Keys.Up AndAlso above IsNot Nothing
+        If processed Then CurrentCell = Me(cell.ColumnIndex, above.Index) Else processed = MyBase.ProcessDataGridViewKey(e)
+        If CurrentCell Is Nothing Then CurrentCell = cell
+        If CurrentCell Is Nothing Then Return processed
+        Dim row As Integer = CurrentCell.RowIndex
+        Dim room As Integer = ClientSize.Height - If(ColumnHeadersVisible, ColumnHeadersHeight, 0) - If(HorizontalScrollBar.Visible, HorizontalScrollBar.Height, 0)
+        first = Math.Min(first, row)
+        Do While first < row AndAlso visible.Where(Function(r) r.Index >= first AndAlso r.Index <= row).Sum(Function(r) r.Height) > room
+            first = visible.First(Function(r) r.Index > first).Index
+        Loop
+        FirstDisplayedScrollingRowIndex = first
+        Return processed
+    End Function
 
     Private Sub SetCurrentCellDirty(ByVal dirty As Boolean)
         If m_DirtyField Is Nothing OrElse CBool(m_DirtyField.GetValue(Me)) = dirty Then Return

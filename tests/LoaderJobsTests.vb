@@ -60,16 +60,36 @@ Public Class LoaderJobsTests
         Dim f = OpenAll()
         Assert.Equal(52, Shown(f).Length)
         Enter(f, "SV", "30")
+        Enter(f, "LEV3", "1")
         Row("tF")("PCValue") = 9500
         f.Recalculation(2)
         f.GridValueCompare()
-        Assert.Equal({"1", "1"}, {f.StatusStripUpdate.Text.Trim(), f.StatusStripError.Text.Trim()})
+        Assert.Equal({"2", "1"}, {f.StatusStripUpdate.Text.Trim(), f.StatusStripError.Text.Trim()})
         Click(f, "ToolStripMenuItemUpdateList_Click")
-        Assert.Equal({"SV"}, Shown(f))
+        Assert.Equal({"SV", "LEV3"}, Shown(f))
+
+        ' Return after an edit moves down the list, Down at its end stays, and Up goes back, with the
+        ' list's rows kept in view.
+        Dim g = f.DataGridView1
+        Dim displayed = Function() Shown(f).Where(Function(a) g.Rows(Idx(a)).Displayed).ToArray()
+        g.Focus()
+        g.BeginEdit(True)
+        g.EditingControl.Text = "40"
+        Press(g.EditingControl, Keys.Enter)
+        Assert.Equal({"40", "LEV3"}, {CStr(Cell(f, "SV").Value), CStr(g.CurrentRow.Cells("AbbrName").Value)})
+        g.Refresh()
+        Assert.Equal({"SV", "LEV3"}, displayed())
+        Press(g, Keys.Down)
+        Assert.Equal(Idx("LEV3"), g.CurrentCellAddress.Y)
+        Press(g, Keys.Up)
+        g.Refresh()
+        Assert.Equal(Idx("SV"), g.CurrentCellAddress.Y)
+        Assert.Equal({"SV", "LEV3"}, displayed())
+
         Click(f, "ToolStripMenuItemErrorList_Click")
         Assert.Equal({"tF"}, Shown(f))
         Click(f, "ToolStripMenuItemUAndEList_Click")
-        Assert.Equal({"tF", "SV"}, Shown(f))
+        Assert.Equal({"tF", "SV", "LEV3"}, Shown(f))
         Click(f, "ToolStripMenuItemAllList_Click")
         Assert.Equal(52, Shown(f).Length)
 

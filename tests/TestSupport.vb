@@ -73,6 +73,12 @@ Public Module TestSupport
         Return m.Invoke(target, args)
     End Function
 
+    ''' <summary>A key pressed on a control as the message loop delivers it: preprocessed, else sent on.</summary>
+    Public Sub Press(c As Control, key As Keys)
+        Dim m = Message.Create(c.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+        If Not c.PreProcessMessage(m) Then c.WindowTarget.OnMessage(m)
+    End Sub
+
     ''' <summary>Runs a click handler of a form as the user's click does.</summary>
     Public Sub Click(target As Object, handler As String)
         CallPrivate(target, handler, Nothing, EventArgs.Empty)
