@@ -133,9 +133,9 @@ Public Class AdjCForm
     End Sub
 
     Private Sub BtnStart_Click(sender As System.Object, e As System.EventArgs) Handles BtnStart.Click
+        Dim m_WForm As WaitingForm = Nothing
         Try
             Dim tmpResult As Boolean
-            Dim m_WForm As WaitingForm
             m_WForm = New WaitingForm()
             m_WForm.Show()
             If pIndex = 0 Then
@@ -155,6 +155,7 @@ Public Class AdjCForm
             End If
             m_WForm.Close()
         Catch ex As Exception
+            If m_WForm IsNot Nothing Then m_WForm.Close()
             Call MessageOutPut(m_AdjMainForm.CommunicationResult, Me.Text, ex.Message, 3)
         End Try
     End Sub
@@ -162,6 +163,7 @@ Public Class AdjCForm
     Private Sub Ok_Button_Click(sender As System.Object, e As System.EventArgs) Handles Ok_Button.Click
 
         Dim tmpAddr As UInt16
+        Dim m_WForm As WaitingForm = Nothing
         Try
             ' Cleared on every step, so closing the form between steps restores the original
             ' settings through FormClosed.
@@ -180,7 +182,6 @@ Public Class AdjCForm
 
             Dim tmpResult As Boolean
             Dim tmpCmd, tmpKind, tmpData As UInt16
-            Dim m_WForm As WaitingForm
             m_WForm = New WaitingForm()
             m_WForm.Show()
 
@@ -254,6 +255,7 @@ Public Class AdjCForm
 
             tmpResult = SendTestCommandClear(Me.Text)
             If tmpResult = False Then
+                m_WForm.Close()
                 MsgBox("Terminate adjustment.  Stop the program and confirm the communication connection.And to restore the original data of the controller, put off the main power of the controller and put it on again.", MsgBoxStyle.Information, Me.Text)
                 ' At the final step, a failed clear still closes. With mCloseFlag False,
                 ' FormClosed then runs the restore.
@@ -319,17 +321,18 @@ Public Class AdjCForm
             m_WForm.Close()
 
         Catch ex As Exception
+            If m_WForm IsNot Nothing Then m_WForm.Close()
             Call MessageOutPut(m_AdjMainForm.CommunicationResult, Me.Text, ex.Message, 3)
         End Try
     End Sub
 
     Private Sub Break_Button_Click(sender As System.Object, e As System.EventArgs) Handles Break_Button.Click
+        Dim m_WForm As WaitingForm = Nothing
         Try
             ' Set before any device call so the Close at the end does not make FormClosed run this
             ' handler a second time.
             mCloseFlag = True
             Dim tmpResult As Boolean
-            Dim m_WForm As WaitingForm
             m_WForm = New WaitingForm()
             m_WForm.Show()
             tmpResult = SendTestCommandClear(Me.Text)
@@ -377,6 +380,7 @@ Public Class AdjCForm
             m_WForm.Close()
             Me.Close()
         Catch ex As Exception
+            If m_WForm IsNot Nothing Then m_WForm.Close()
             Call MessageOutPut(m_AdjMainForm.CommunicationResult, Me.Text, ex.Message, 3)
         End Try
     End Sub

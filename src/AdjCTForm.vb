@@ -107,6 +107,7 @@ Public Class AdjCTForm
         Dim wrd As UInt16
         Dim mEndFlag As Boolean = False
         Dim mSendData() As Integer = StepCodes()
+        Dim waitingDlg As WaitingForm = Nothing
 
         Try
             ' The first press only highlights the first step and relabels the button. No command
@@ -123,7 +124,7 @@ Public Class AdjCTForm
             mCloseFlag = False
             wrd = 1
 
-            Dim waitingDlg As New WaitingForm
+            waitingDlg = New WaitingForm
             waitingDlg.Show()
             res = SendTestCommandClear(Me.Text)
             If Not res Then
@@ -184,17 +185,19 @@ Public Class AdjCTForm
                 Me.Close()
             End If
         Catch ex As Exception
+            If waitingDlg IsNot Nothing Then waitingDlg.Close()
             MessageOutPut(m_AdjMainForm.CommunicationResult, Me.Text, ex.Message, 3)
         End Try
     End Sub
 
     Private Sub Break_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Break_Button.Click
+        Dim waitingDlg As WaitingForm = Nothing
         Try
             'sending resetting from here.
             mCloseFlag = True
             Dim res As Boolean
 
-            Dim waitingDlg As New WaitingForm
+            waitingDlg = New WaitingForm
             waitingDlg.Show()
             res = SendTestCommandClear(Me.Text)
             If Not res Then
@@ -205,6 +208,7 @@ Public Class AdjCTForm
             waitingDlg.Close()
             Me.Close()
         Catch ex As Exception
+            If waitingDlg IsNot Nothing Then waitingDlg.Close()
             MessageOutPut(m_AdjMainForm.CommunicationResult, Me.Text, ex.Message, 3)
         End Try
     End Sub

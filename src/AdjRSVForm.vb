@@ -182,17 +182,18 @@ Public Class AdjRSVForm
                 Exit Sub
             End If
         Catch ex As System.Exception
+            If SubForm IsNot Nothing Then SubForm.Close()
             MessageOutPut(m_AdjMainForm.CommunicationResult, Me.Text, ex.Message, 3)
         End Try
     End Sub
 
     Private Sub Break_Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Break_Button.Click
+        Dim SubForm As WaitingForm = Nothing
         Try
             mTimerMaximum = 6
             ' Set first so the Close below does not make FormClosed call this handler again.
             mCloseFlag = True
             Dim iRet As Boolean
-            Dim SubForm As WaitingForm
             SubForm = New WaitingForm
             SubForm.Show()
             iRet = SendTestCommandClear(Me.Text)
@@ -202,6 +203,7 @@ Public Class AdjRSVForm
             SubForm.Close()
             Me.Close()
         Catch ex As System.Exception
+            If SubForm IsNot Nothing Then SubForm.Close()
             MessageOutPut(m_AdjMainForm.CommunicationResult, Me.Text, ex.Message, 3)
         End Try
     End Sub

@@ -153,13 +153,16 @@ Public Class AdjmainForm
         Dim port As String
         Try
             ports = SerialPort.GetPortNames()
+            ' A refresh keeps the port shown, which clearing the list would drop.
+            Dim shown As String = cmbPortName.Text
             cmbPortName.Items.Clear()
             For Each port In ports
                 cmbPortName.Items.Add(port)
             Next
+            cmbPortName.Text = shown
 
             ' Only load (mFlag 1) restores the saved port. The click refresh (0) rebuilds the list
-            ' without setting the text.
+            ' and keeps the text.
             If mFlag = 1 Then
                 cmbPortName.Text = My.Settings.SerialPort
                 ' An empty saved port selects the first listed port. With no ports present the box
@@ -271,7 +274,8 @@ Public Class AdjmainForm
                     MsgBox(msg, vbOKOnly Or MsgBoxStyle.Information, Text)
             End Select
         Catch ex As Exception
-            MessageOutPut(ex.Message, 3)
+            ' Not through MessageOutPut again: the same output would fail again, without end.
+            MsgBox(ex.Message, vbOKOnly Or MsgBoxStyle.Critical, Text)
         End Try
     End Sub
 
@@ -282,6 +286,7 @@ Public Class AdjmainForm
         Dim helpfrm As New HelpForm()
         Try
             helpfrm.ShowDialog()
+            helpfrm.Dispose()
         Catch ex As Exception
             MessageOutPut(ex.Message, 3)
         End Try
@@ -455,12 +460,13 @@ Public Class AdjmainForm
         TabControl1.SelectedIndex = 1
     End Sub
     Public Sub SpecInit()
+        Dim mWaitingForm As WaitingForm = Nothing
         Try
             Dim ret As Boolean
             Dim index As Integer
             Dim c As CompareInfo
             mTimerMaximum = 40
-            Dim mWaitingForm As New WaitingForm
+            mWaitingForm = New WaitingForm
             mWaitingForm.Show()
             '初期化パラメータを読み込む
             m_mainForm.InitdataGridTable(m_Language)
@@ -556,6 +562,7 @@ Public Class AdjmainForm
             mWaitingForm.Close()
             MessageOutPut(GetXMLMessage("downloadMessage"), 10)
         Catch ex As Exception
+            If mWaitingForm IsNot Nothing Then mWaitingForm.Close()
             MessageOutPut(ex.Message, MessageOutNum)
         Finally
             mTimerMaximum = 32
@@ -678,11 +685,12 @@ Public Class AdjmainForm
     ''' and asks the technician to power-cycle the controller to restore its data.
     ''' </summary>
     Private Sub btnAdjFix_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdjFix.Click
+        Dim mWaitingForm As WaitingForm = Nothing
         Try
             If MessageBox.Show("Do you want to Fix the init parameter?", Text, MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
                 Exit Sub
             End If
-            Dim mWaitingForm As New WaitingForm
+            mWaitingForm = New WaitingForm
             Dim ret As Boolean
             mWaitingForm.Show()
             sendWordData(0) = &HF864
@@ -726,6 +734,7 @@ Public Class AdjmainForm
             mWaitingForm.Close()
             MessageOutPut("Fix parameter completed.", 10)
         Catch ex As Exception
+            If mWaitingForm IsNot Nothing Then mWaitingForm.Close()
             MessageOutPut(ex.Message, 3)
         End Try
     End Sub

@@ -206,6 +206,14 @@ Public Class ModBusComm
                 Exit Function
             End If
 
+            ' Only an exception reply may be 5 bytes long; a normal one echoes all 8.
+            If recvBufferByte.Length <> 8 Then
+                InfoText = GetXMLMessage("errorDataAnswer")
+                ErrorNo = 1
+                recvFunctionCode10 = False
+                Exit Function
+            End If
+
             ' The echoed address is compared with the converted Address, not with fullAddress.
             ReciveAdd = CType((recvBufferByte(2) * 256 + recvBufferByte(3)), UInt16)
 

@@ -573,13 +573,13 @@ Public Class MultiStation
 
             AllSelectFlag = 0
 
-            dispRowNo = 0
+            dispRowNo = -1
             For i = 0 To GridMaxRow - 1
 
-                ' dispRowNo stays 0 until the first ticked row is found, and the view is then
+                ' dispRowNo stays -1 until the first ticked row is found, and the view is then
                 ' scrolled to that row.
                 If DataGridView1.Rows(i).Cells.Item(COLUMN_SEL).Value = True Then
-                    If dispRowNo = 0 Then
+                    If dispRowNo < 0 Then
                         dispRowNo = i
                     End If
                     DataGridView1.Rows(i).Visible = True
@@ -590,7 +590,7 @@ Public Class MultiStation
 
             Next
 
-            DataGridView1.FirstDisplayedScrollingRowIndex = dispRowNo
+            DataGridView1.FirstDisplayedScrollingRowIndex = Math.Max(dispRowNo, 0)
             My.Application.DoEvents()
 
         Catch ex As Exception
@@ -607,6 +607,8 @@ Public Class MultiStation
 
         Try
 
+            ' Every row is shown again, as after All Item.
+            AllSelectFlag = -1
             ProgressBar1.Value = 0
             SendStationOKNum.Text = ""
             SendStationNGNum.Text = ""

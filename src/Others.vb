@@ -718,7 +718,7 @@ ExitHere:
                     ' A value outside the Long range throws here and is reported as False by the
                     ' outer Catch.
                     mretValue = System.Math.Round(mValue, 0, MidpointRounding.AwayFromZero)
-                    m_PCValue = mValue
+                    m_PCValue = mretValue
                 End If
 
             Catch ex As Exception

@@ -326,7 +326,8 @@ Public Class Report
 
         Catch ex As Exception
             sw.Close()
-            MessageOutPut(ex.Message, 3)
+            ' SaveCSVAndText reports the error and shows no success message.
+            Throw
 
         End Try
 
@@ -500,6 +501,7 @@ Public Class Report
 
         Try
             myprtFontForm.ShowDialog()
+            myprtFontForm.Dispose()
 
         Catch ex As Exception
             MessageOutPut(ex.Message, 3)

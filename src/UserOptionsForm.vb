@@ -109,7 +109,7 @@ Public Class UserOptionsForm
         Dim mCount As Integer
         Me.ComboBoxLanguage.Items.Clear()
         ' Empty slots are skipped, so an item's index matches its slot only when every earlier
-        ' slot is filled.
+        ' slot is filled; the second slot's item is therefore looked up by its text.
         If (My.Settings.Language1 <> "") Then
             Me.ComboBoxLanguage.Items.Add(My.Settings.Language1)
         End If
@@ -124,7 +124,7 @@ Public Class UserOptionsForm
             If (My.Settings.Language = My.Settings.Language1) Then
                 Me.ComboBoxLanguage.SelectedIndex = 0
             ElseIf (My.Settings.Language = My.Settings.Language2) Then
-                Me.ComboBoxLanguage.SelectedIndex = 1
+                Me.ComboBoxLanguage.SelectedIndex = Me.ComboBoxLanguage.Items.IndexOf(My.Settings.Language2)
             ElseIf (mCount = 3) Then
                 Me.ComboBoxLanguage.SelectedIndex = 2
             End If

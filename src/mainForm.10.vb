@@ -81,12 +81,13 @@ Partial Public Class mainForm
         Dim tSplit1 As String()
         Dim m_Hash As Hashtable
         Dim strPFXValue As String = ""
+        Dim sr As StreamReader = Nothing
 
         Try
             bResult = False
 
-            ' When the table is already loaded, neither hashtable is reset, so m_PXFHashtable
-            ' keeps the values from the previous file. Formula 3 adds onto those values.
+            ' The table and the hashtables are built on the first load only. Every later file
+            ' starts from 0 values again, below, as Formula 3 adds onto them.
             If m_Datatable.Rows.Count <= 0 Then
                 If mFlag = 1 Then
                     ts = New StringReader(My.Resources.PXR)
@@ -124,8 +125,11 @@ Partial Public Class mainForm
                     m_PXFHashtable.Add("SPEd", CDbl(0))
                 End If
             End If
+            For Each key As Object In New ArrayList(m_PXFHashtable.Keys)
+                m_PXFHashtable(key) = CDbl(0)
+            Next
 
-            Dim sr As New StreamReader(fName, _
+            sr = New StreamReader(fName, _
                     System.Text.Encoding.GetEncoding(EncodingCode))
             m_Hash = New Hashtable()
             Do
@@ -187,6 +191,7 @@ Partial Public Class mainForm
             End If
             bResult = True
         Catch ex As Exception
+            If sr IsNot Nothing Then sr.Close()
             MessageOutPut(ex.Message, MessageOutNum)
         End Try
         Return bResult

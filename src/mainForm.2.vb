@@ -238,8 +238,9 @@ Partial Public Class mainForm
             End If
             Me.ActiveControl = Me.DataGridView1
 
-            ToolStripMenuItemBR38400.Checked = True
-            ToolStripMenuItemPTNone.Checked = True
+            ' The port always opens at 38400 8N1, so those items are ticked, and alone.
+            ToolStripMenuItemBR38400_Click(Nothing, Nothing)
+            ToolStripMenuItemPTNone_Click(Nothing, Nothing)
 
             m_LoadEventFlag = False
         Catch ex As Exception
@@ -251,6 +252,8 @@ Partial Public Class mainForm
         Try
 
             Dim ports() As String = IO.Ports.SerialPort.GetPortNames()
+            ' A refresh keeps the port shown, which clearing the list would drop.
+            Dim shown As String = cmbPortName.Text
 
             cmbPortName.Items.Clear()
 
@@ -258,6 +261,7 @@ Partial Public Class mainForm
             For Each p In ports
                 cmbPortName.Items.Add(p)
             Next p
+            cmbPortName.Text = shown
             If mFlag = 1 Then
                 ' Falls back to the first listed port only when the saved name is empty. The list
                 ' is rebuilt from the ports present at this moment.

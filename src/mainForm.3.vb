@@ -68,9 +68,8 @@ Partial Public Class mainForm
             ' Writes the single register with function 10 (write multiple registers), carrying one
             ' word.
             m_sendMBC.createFunctionCode10(1, 40114, 1, sendData) '10 Write multiple registers
-            ' The result of RcvSendRetry is not checked. The function returns False only for a
-            ' closed port or an exception.
-            RcvSendRetry(2)
+            ' False when the send or the reply fails, as for a closed port or an exception.
+            SendFROMCtrlState = RcvSendRetry(2)
         Catch ex As Exception
             MessageOutPut(ex.Message, MessageOutNum)
             SendFROMCtrlState = False

@@ -314,6 +314,7 @@ Partial Public Class mainForm
                     ' selected one.
                     .CurrentCell = myCell
                     myForm.ShowDialog()
+                    myForm.Dispose()
                     GridValueCompare()
                 End With
 
@@ -610,10 +611,8 @@ Partial Public Class mainForm
             ' is 257, with a high byte of 1 and a low byte of 1.
             wValue = CInt("&" & mStr)
 
-            ' CInt on the division rounds to the nearest even integer instead of truncating, so
-            ' "H0180" (384) gives 1.5, which rounds to 2 and selects ColorFormula2 rather than
-            ' ColorFormula1.
-            Select Case CInt(wValue / 256)
+            ' The high byte picks the formula: "H0180" (384) selects ColorFormula1.
+            Select Case wValue \ 256
                 Case 1
                     wPFlag = ColorFormula1()
                 Case 2
@@ -779,6 +778,7 @@ Partial Public Class mainForm
             CSVToDataGrid = True
 
         Catch ex As Exception
+            If sr IsNot Nothing Then sr.Close()
             MessageOutPut(ex.Message, MessageOutNum)
         End Try
 

@@ -24,7 +24,7 @@ Partial Public Class mainForm
         Dim sw As New StreamWriter(fName, False, System.Text.Encoding.GetEncoding(EncodingCode))
 
         ' The writer is opened before this Try, so a failure to open the file is not caught here.
-        ' SaveCSVAndText catches it and returns False.
+        ' SaveCSVAndText catches it, and a failure to write, and returns False.
         Try
             'version
             wStr = CONSTVER & ControlChars.NewLine
@@ -65,7 +65,7 @@ Partial Public Class mainForm
             sw.Close()
         Catch ex As Exception
             sw.Close()
-            MessageOutPut(ex.Message, MessageOutNum)
+            Throw
         End Try
     End Sub
 #End Region
@@ -128,13 +128,13 @@ Partial Public Class mainForm
                 If TypeOf dGrid.Rows(i).Cells("Value") Is DataGridViewComboBoxCell Then
                     '項目ｺﾝﾎﾞボックス
                     _DGC = CType(dGrid.Rows(i).Cells("Value"), DataGridViewComboBoxCell)
-                    tStr = _DGC.Value.ToString & ","
+                    tStr = Convert.ToString(_DGC.Value) & ","
                 ElseIf TypeOf dGrid.Rows(i).Cells("Value") Is DataGridViewButtonCell Then
                     '項目ボタン
                     _BTN = CType(dGrid.Rows(i).Cells("Value"), DataGridViewButtonCell)
-                    tStr = _BTN.Value.ToString & ","
+                    tStr = Convert.ToString(_BTN.Value) & ","
                 Else
-                    tStr = dGrid.Rows(i).Cells("Value").Value.ToString & ","
+                    tStr = Convert.ToString(dGrid.Rows(i).Cells("Value").Value) & ","
                 End If
                 wStr &= tStr & AddVbTab(txtColumnWidth(2), tStr)
                 'UNIT
@@ -156,7 +156,7 @@ Partial Public Class mainForm
             sw.Close()
         Catch ex As Exception
             sw.Close()
-            MessageOutPut(ex.Message, MessageOutNum)
+            Throw
         End Try
     End Sub
 #End Region
@@ -291,10 +291,10 @@ Partial Public Class mainForm
             End If
             'こいつはCurrentCellが確定されていなくても値をReturnするので必要
             If Not IsNothing(DataGridView1.CurrentCell) Then
-                ' Sending Enter ends the open cell edit so the typed value is committed before the
-                ' check and the save.
+                ' Ending the open cell edit here commits the typed value before the check and the
+                ' save.
                 If DataGridView1.CurrentCell.IsInEditMode Then
-                    SendKeys.Send("{Enter}")
+                    DataGridView1.EndEdit()
                 End If
             End If
 
@@ -774,10 +774,10 @@ Partial Public Class mainForm
 
             'こいつはCurrentCellが確定されていなくても値をReturnするので必要
             If Not IsNothing(DataGridView1.CurrentCell) Then
-                ' Sending Enter ends the open cell edit so the typed value is committed before the
-                ' check and the write.
+                ' Ending the open cell edit here commits the typed value before the check and the
+                ' write.
                 If DataGridView1.CurrentCell.IsInEditMode Then
-                    SendKeys.Send("{Enter}")
+                    DataGridView1.EndEdit()
                 End If
             End If
 
@@ -791,8 +791,8 @@ Partial Public Class mainForm
             Call ProgressBarInit()
             '通信開始
             wFlag = Connect()
-            ' Exit Sub still runs Finally, so the progress bar and the controls are reset on every
-            ' exit from here on.
+            ' Exit Sub still runs Finally, so the port is closed and the progress bar and the
+            ' controls are reset on every exit from here on.
             If Not wFlag Then Exit Sub
             'データのリード
             wFlag = VerSerial(stNo)
@@ -811,6 +811,9 @@ Partial Public Class mainForm
         Catch ex As Exception
             MessageOutPut(ex.Message, MessageOutNum)
         Finally
+            If SerialPort1.IsOpen Then
+                SerialPort1.Close()
+            End If
             Call ProgressBarInit()
             Call SetEnable(True)
         End Try
@@ -879,6 +882,12 @@ Clean:
 
         Catch ex As Exception
             MessageOutPut(ex.Message, MessageOutNum)
+            ' The steps after Clean are skipped by the exception, so they are done here.
+            If SerialPort1.IsOpen Then
+                SerialPort1.Close()
+            End If
+            Call ProgressBarInit()
+            Call SetEnable(True)
         End Try
     End Sub
 #End Region

@@ -181,7 +181,8 @@ Partial Public Class mainForm
             End Select
 
         Catch ex As Exception
-            MessageOutPut(ex.Message, MessageOutNum)
+            ' Not through MessageOutPut again: the same output would fail again, without end.
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Me.Text)
         End Try
     End Sub
 
@@ -193,7 +194,8 @@ Partial Public Class mainForm
         Dim mStrL, mStrH As String
         Try
             ' mNo picks the alarm pair and must be 0 to 5. Any other value throws, and the catch
-            ' only logs it.
+            ' only logs it. A name the parameter set lacks leaves every row unchanged.
+            If m_AbbrNameHashtable(AH1LName(mNo)) Is Nothing Or m_AbbrNameHashtable(AH1HName(mNo)) Is Nothing Then Exit Sub
             mIndexL = CInt(m_AbbrNameHashtable(AH1LName(mNo)))
             mIndexH = CInt(m_AbbrNameHashtable(AH1HName(mNo)))
             Dim mRowsCount As Integer = DataGridView1.Rows.Count

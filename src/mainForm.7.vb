@@ -516,6 +516,7 @@ Partial Public Class mainForm
         Try
             ' Shown modally, so the main form waits until help is closed.
             mHelpForm.ShowDialog()
+            mHelpForm.Dispose()
 
         Catch ex As Exception
             MessageOutPut(ex.Message, MessageOutNum)

@@ -220,7 +220,7 @@ Partial Public Class mainForm
         If Not GetGridPCValueByAbbrName("CTrL", valueM2) Then
             Exit Function
         End If
-        If ((valueM1 = 1) And (valueM2 = 0)) Then
+        If Not ((valueM1 = 1) And (valueM2 = 0)) Then
             Exit Function
         End If
         ColorFormula7 = True

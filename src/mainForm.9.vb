@@ -132,12 +132,14 @@ Partial Public Class mainForm
             If size <= 0 Then
                 Exit Sub
             End If
-            ' Each event replaces recvBufferByte with an array of exactly the bytes just read, so
-            ' only the latest chunk is kept. For example, 7 bytes read gives a 7-element array.
-            m_sendMBC.recvBufferByte = New Byte(size - 1) {}
+            ' A reply can arrive over several events: while the bytes kept so far are not a whole
+            ' reply, the chunk is added after them, as ReadSerialPortData does; else it starts a
+            ' new reply. For example, 5 bytes then 3 bytes give an 8-element array.
+            Dim start As Integer = If(mReadportEvent AndAlso Not m_sendMBC.recvFunctionEnd, m_sendMBC.recvBufferByte.Length, 0)
+            ReDim Preserve m_sendMBC.recvBufferByte(start + size - 1)
 
             For i = 0 To size - 1
-                m_sendMBC.recvBufferByte(i) = gbuf(i)
+                m_sendMBC.recvBufferByte(start + i) = gbuf(i)
             Next i
 
             ' This signals DoWaitReadPortEvent. The flag is only ever set here, never cleared.

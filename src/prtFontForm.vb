@@ -35,6 +35,7 @@ Public Class prtFontForm
             m_tFont = prtFontDiag.Font
             PrtFontNameTextBox.Text = m_tFont.Name & ", " & m_tFont.SizeInPoints
         End If
+        prtFontDiag.Dispose()
 
     End Sub
 

@@ -242,18 +242,22 @@ Public Class LoaderJobsTests
     <Fact>
     Public Sub SavedPxfLoadsBackToTheSameValuesAndRowsInErrorStopTheSave()
         Dim f = OpenAll()
-        Enter(f, "SV", "30")
         Enter(f, "PVU", "°F")
         Enter(f, "OPT", "0110")
         Enter(f, "dSP1", "0005")
-        Dim saved = m_dataTable.Rows.Cast(Of DataRow)().Select(Function(x) CLng(x("PCValue"))).ToArray()
-        Dim texts = f.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells("Value").Value)).ToArray()
+        ' SV is still being typed when Save is chosen: the save takes the typed value.
+        f.DataGridView1.CurrentCell = Cell(f, "SV")
+        f.DataGridView1.BeginEdit(True)
+        f.DataGridView1.EditingControl.Text = "30"
         Dim path = TempFile(".pxf")
         Using d As New DialogAnswerer(DialogResult.Yes, path)
             Click(f, "CSVSave_Click")
             Assert.Equal({GetXMLMessage("SaveConfirmMessage")}, d.Texts.ToArray())
         End Using
+        Dim saved = m_dataTable.Rows.Cast(Of DataRow)().Select(Function(x) CLng(x("PCValue"))).ToArray()
+        Dim texts = f.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells("Value").Value)).ToArray()
         Assert.StartsWith(CONSTVER1, IO.File.ReadAllLines(path)(0))
+        Assert.Contains("SV,300", IO.File.ReadAllLines(path))
 
         f = OpenAll()
         Assert.Equal(250L, PC("SV"))
@@ -290,12 +294,18 @@ Public Class LoaderJobsTests
         Assert.Equal({"2.5", "2.0", "105.0", "40.0", "-10.0", "300.0"}, {"P", "tF", "FLo1", "SV", "PVb", "PVF"}.Select(shown).ToArray())
 
         Dim pxg = TempFile(".pxg")
-        IO.File.WriteAllLines(pxg, {"GAIN,0", "TRIG,4", "FULL_L,-4", "SETV,12.5"})
+        IO.File.WriteAllLines(pxg, {"GAIN,0", "TRIG,4", "FULL_L,-4", "SETV,12.5", "FREQ,30"})
         Using New DialogAnswerer(DialogResult.Yes, pxg)
             Click(f, "PXGToolStripMenuItem_Click")
         End Using
         Assert.Equal({1L, 2L, 1L, -50L, 125L}, {"P", "CtRL", "SPEd", "FLo1", "SV"}.Select(AddressOf PC).ToArray())
         Assert.Equal({"0.1", "2", "12.5"}, {"P", "CtRL", "SV"}.Select(shown).ToArray())
+        ' The same file again gives the same values (FREQ adds onto its start value, 0).
+        Dim first = m_dataTable.Rows.Cast(Of DataRow)().Select(Function(x) CLng(x("PCValue"))).ToArray()
+        Using New DialogAnswerer(DialogResult.Yes, pxg)
+            Click(f, "PXGToolStripMenuItem_Click")
+        End Using
+        Assert.Equal(first, m_dataTable.Rows.Cast(Of DataRow)().Select(Function(x) CLng(x("PCValue"))).ToArray())
     End Sub
 
     <Fact>
@@ -351,6 +361,14 @@ Public Class LoaderJobsTests
         Dim keep = {Settings.Language, Settings.Font}
         Dim languages = {Settings.Language1, Settings.Language2, Settings.Language3}
         Try
+            ' With the first slot empty the list starts at the second, which is preselected.
+            Settings.Language1 = ""
+            Settings.Language = languages(1)
+            Dim shortList As New UserOptionsForm()
+            shortList.Show()
+            Assert.Equal(languages(1), shortList.ComboBoxLanguage.SelectedItem)
+            shortList.Close()
+            Settings.Language1 = languages(0)
             Dim opt As New UserOptionsForm()
             opt.Show()
             Assert.Equal(languages.Where(Function(l) l <> "").ToArray(), opt.ComboBoxLanguage.Items.Cast(Of String)().ToArray())
@@ -370,10 +388,23 @@ Public Class LoaderJobsTests
             ' The port always opens at 38400 8N1, which the next start ticks alone.
             Assert.Equal({38400L, 0L}, {Settings.Baudrate, CLng(Settings.Parity)})
             Assert.Equal(languages, {Settings.Language1, Settings.Language2, Settings.Language3})
+
+            ' A start reads the texts from the chosen language's folder where it holds them.
+            Dim folder = "Language-" & Guid.NewGuid().ToString("N")
+            IO.Directory.CreateDirectory(folder)
+            IO.File.WriteAllText(IO.Path.Combine(folder, "Itemes.XML"), "<Items><setting name=""FromFolder"" value=""1""/></Items>")
+            Dim app As New Global.PXFAdjLoader.My.MyApplication()
+            For Each language In {folder, "English"}
+                CallPrivate(app, "SetXMLFileName", language)
+                CallPrivate(app, "loadXmlFile")
+                Assert.Equal(language = folder, xmlItemsDoc.OuterXml.Contains("FromFolder"))
+            Next
+            IO.Directory.Delete(folder, True)
         Finally
             m_mainForm = Nothing
             m_AdressHashtable.Clear()
             m_AbbrNameHashtable.Clear()
+            Settings.Language1 = languages(0)
             Settings.Language = keep(0)
             Settings.Font = keep(1)
             Settings.Save()

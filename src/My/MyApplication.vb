@@ -48,9 +48,10 @@ Namespace My
 
         Private Sub SetXMLFileName(ByVal mLanguages As String)
             Try
-                m_xmlMessagesFileName = "" & mLanguages & "\\Messages.XML"
-                m_xmlItemsFileName = "" & mLanguages & "\\Itemes.XML" '   相対パスのためにEXE直下に存在する必要がある
-                m_xmlComboboxFileName = "" & mLanguages & "\\ComboboxGroup.XML"
+                ' Combined for the system's separator, as the help page's path is.
+                m_xmlMessagesFileName = System.IO.Path.Combine(mLanguages, "Messages.XML")
+                m_xmlItemsFileName = System.IO.Path.Combine(mLanguages, "Itemes.XML") '   相対パスのためにEXE直下に存在する必要がある
+                m_xmlComboboxFileName = System.IO.Path.Combine(mLanguages, "ComboboxGroup.XML")
 
             Catch ex As Exception
                 MessageOutPut(ex.Message, 3)
@@ -79,18 +80,19 @@ Namespace My
                 If xmlMessagesDoc Is Nothing Then
                     xmlMessagesDoc = New XmlDocument()
                 End If
-                ' LoadXml replaces any content already in the document.
-                xmlMessagesDoc.LoadXml(My.Resources.Messages)
+                ' Load and LoadXml replace any content already in the document. A file of the
+                ' chosen language's folder is read when there is one, else the built-in text.
+                If System.IO.File.Exists(m_xmlMessagesFileName) Then xmlMessagesDoc.Load(m_xmlMessagesFileName) Else xmlMessagesDoc.LoadXml(My.Resources.Messages)
 
                 If Others.xmlItemsDoc Is Nothing Then
                     Others.xmlItemsDoc = New XmlDocument()
                 End If
-                Others.xmlItemsDoc.LoadXml(My.Resources.Itemes)
+                If System.IO.File.Exists(m_xmlItemsFileName) Then Others.xmlItemsDoc.Load(m_xmlItemsFileName) Else Others.xmlItemsDoc.LoadXml(My.Resources.Itemes)
 
                 If Others.xmlComboboxDoc Is Nothing Then
                     Others.xmlComboboxDoc = New XmlDocument()
                 End If
-                Others.xmlComboboxDoc.LoadXml(My.Resources.ComboboxGroup)
+                If System.IO.File.Exists(m_xmlComboboxFileName) Then Others.xmlComboboxDoc.Load(m_xmlComboboxFileName) Else Others.xmlComboboxDoc.LoadXml(My.Resources.ComboboxGroup)
             Catch ex As Exception
                 MessageOutPut(ex.Message, 3)
             End Try
