@@ -59,7 +59,7 @@ Module AdjModule
         End Try
     End Function
 
-#Region "Adjustment window (issue: adjustment)"
+#Region "Adjustment window"
 
     ''' <summary>The controller's product code (PILC), serial number and firmware version.</summary>
     Public Class TPilc
@@ -291,7 +291,7 @@ Module AdjModule
 
 #End Region
 
-#Region "Test tab (issue: test tab)"
+#Region "Test tab"
 
     ''' <summary>Row of m_TestTable for the open test: the button's position in TestButtons
     ''' (0 O1 relay … 9 O2 transfer voltage, 10 RSV, 11 CT, 12 PFB, 13 Di, 14 Do1-3, 15 Do4-5).</summary>
