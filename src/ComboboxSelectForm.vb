@@ -89,7 +89,7 @@ Public Class ComboboxSelectForm
                     owner.PvTPvUChange(2)
                 End If
 
-                If CType(m_Cell.Value, Object) = CType(.Item("InitValue"), Object) Then
+                If m_Cell.Value = .Item("InitValue") Then
                     m_Cell.Style.ForeColor = owner.m_CharColor(NORMAL_ITEM_COLOR)
                 Else
                     m_Cell.Style.ForeColor = owner.m_CharColor(UPDATE_ITEM_COLOR)

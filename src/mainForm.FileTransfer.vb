@@ -423,7 +423,7 @@ Partial Public Class mainForm
                     m_sendMBC.Init()
                     ' 3 selects function 03, reading holding registers, for wordCount words
                     ' starting at startAdr.
-                    Call m_sendMBC.createFunctionCode03_04(3, stNo, startAdr, wordCount)
+                    Call m_sendMBC.createFunctionCode03_04(FUNCTION_CODE_03, stNo, startAdr, wordCount)
                     ' A read request is 8 bytes: station, function, start address, word count and
                     ' CRC. Any other length means the request was not built, and the read stops.
                     If m_sendMBC.sendBufferByte.Length <> 8 Then
@@ -473,10 +473,10 @@ Partial Public Class mainForm
         Dim tempFlag As Boolean
 
         Try
-            For readCount = 0 To 2
+            For readCount = 0 To RETRYNUM - 1
                 'タイムアウト処理
                 'CPU側の準備待ち時間
-                Call Sleep(50)
+                Call Sleep(SENDSLEEPTIME)
                 '送信
                 SerialPort1.Write(m_sendMBC.sendBufferByte, 0, m_sendMBC.sendBufferByte.Length)
                 SndWait()
@@ -536,7 +536,7 @@ Partial Public Class mainForm
             Next
             ' A For loop leaves its counter one past the end, so 3 here means every attempt
             ' failed. The message shown is the last attempt's InfoText.
-            If readCount = 3 Then
+            If readCount = RETRYNUM Then
                 If ERROR_ADRESS = 1 Then
                     MessageOutPut(m_sendMBC.InfoText & "(Adress:" & m_sendMBC.fullAddress.ToString & ")", MessageOutNum)
                 Else

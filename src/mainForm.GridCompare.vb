@@ -3,7 +3,7 @@ Partial Public Class mainForm
 
 #Region "Get serial data and convert to string "
     ''' <summary>
-    ''' Polls the port at most WAITTIME times with Sleep(2) between polls, appending every byte that
+    ''' Polls the port at most WAITNUM times with Sleep(WAITTIME) between polls, appending every byte that
     ''' arrives. It returns True as soon as m_sendMBC.recvFunctionEnd reads True, and False when the
     ''' polls run out or an exception is reported.
     ''' </summary>
@@ -12,31 +12,30 @@ Partial Public Class mainForm
 
         Dim dataLen As Integer
         Dim i As Integer
-        Const WAITTIME = 200
 
         Try
             ReadSerialPortData = False
 
-            Dim startinPox As Integer = 0
-            For i = 0 To WAITTIME - 1
+            Dim startPos As Integer = 0
+            For i = 0 To WAITNUM - 1
                 If SerialPort1.BytesToRead > 0 Then
                     dataLen = SerialPort1.BytesToRead
                     ' Grow the shared receive buffer to hold the earlier bytes plus this chunk;
-                    ' startinPox is where the chunk goes. For example, 5 bytes then 3 bytes give
+                    ' startPos is where the chunk goes. For example, 5 bytes then 3 bytes give
                     ' indices 0..7, and the second chunk is copied from index 5.
-                    ReDim Preserve m_sendMBC.recvBufferByte(startinPox + dataLen - 1)
+                    ReDim Preserve m_sendMBC.recvBufferByte(startPos + dataLen - 1)
                     ' Sized to exactly the bytes counted now, so the Read and CopyTo below move
                     ' only the new chunk and not stale bytes from an earlier pass.
                     ReDim m_buffer(dataLen - 1)
                     SerialPort1.Read(m_buffer, 0, dataLen)
-                    m_buffer.CopyTo(m_sendMBC.recvBufferByte, startinPox)
-                    startinPox += dataLen
+                    m_buffer.CopyTo(m_sendMBC.recvBufferByte, startPos)
+                    startPos += dataLen
                 End If
                 If m_sendMBC.recvFunctionEnd Then
                     ReadSerialPortData = True
                     Exit Function
                 Else
-                    Sleep(2)
+                    Sleep(WAITTIME)
                 End If
             Next
         Catch ex As Exception
@@ -53,35 +52,34 @@ Partial Public Class mainForm
     Public Function VerSerial(ByVal stNo As Integer) As Boolean
         Dim blRet As Boolean
         Try
-            Dim recvStr As String = ""
             VerSerial = False
 
             'Version
-            blRet = RcvCommand(4, stNo, 30017, 4)
+            blRet = RcvCommand(FUNCTION_CODE_04, stNo, MOD_ADR_VER, MOD_VER_LEN)
             If blRet Then
                 ' The last RcvCommand argument matches the word count passed to
                 ' GetrecvStringByWord.
-                Others.VerToolStripStatusLabel = m_sendMBC.GetrecvStringByWord(4)
+                Others.VerToolStripStatusLabel = m_sendMBC.GetrecvStringByWord(MOD_VER_LEN)
             Else
                 VerSerial = False
                 Exit Function
             End If
             'PILC
-            blRet = RcvCommand(4, stNo, 30071, 20)
+            blRet = RcvCommand(FUNCTION_CODE_04, stNo, MOD_ADR_PILC, MOD_PILC_LEN)
             If blRet Then
                 ' Padding with 20 spaces and then cutting to 20 keeps the label exactly 20
                 ' characters wide. For example, "AB" becomes "AB" plus 18 spaces, and longer text
                 ' is truncated.
-                PILCToolStripStatusLabel.Text = (m_sendMBC.GetrecvStringByWord(20) & Space(20)).Substring(0, 20)
+                PILCToolStripStatusLabel.Text = (m_sendMBC.GetrecvStringByWord(MOD_PILC_LEN) & Space(MOD_PILC_LEN)).Substring(0, MOD_PILC_LEN)
             Else
                 VerSerial = False
                 Exit Function
             End If
             'serial NO.
-            blRet = RcvCommand(4, stNo, 30091, 10)
+            blRet = RcvCommand(FUNCTION_CODE_04, stNo, MOD_ADR_SERNO, MOD_SERNO_LEN)
             If blRet Then
                 ' Same padding rule as PILC, at width 10.
-                SerNoToolStripStatusLabel.Text = (m_sendMBC.GetrecvStringByWord(10) & Space(10)).Substring(0, 10)
+                SerNoToolStripStatusLabel.Text = (m_sendMBC.GetrecvStringByWord(MOD_SERNO_LEN) & Space(MOD_SERNO_LEN)).Substring(0, MOD_SERNO_LEN)
             Else
                 VerSerial = False
                 Exit Function
@@ -100,13 +98,12 @@ Partial Public Class mainForm
     Public Function ReadVer(ByVal stNo As Integer) As Boolean
         Dim blRet As Boolean
         Try
-            Dim recvStr As String = ""
             ReadVer = False
 
             'Software Version
-            blRet = RcvCommand(4, stNo, 30017, 4)
+            blRet = RcvCommand(FUNCTION_CODE_04, stNo, MOD_ADR_VER, MOD_VER_LEN)
             If blRet Then
-                Others.SoftVer = m_sendMBC.GetrecvStringByWord(4)
+                Others.SoftVer = m_sendMBC.GetrecvStringByWord(MOD_VER_LEN)
             Else
                 ReadVer = False
                 Exit Function
@@ -349,8 +346,8 @@ Partial Public Class mainForm
                         ' Rows that are read-only, or carry PCValue 999999 or Adress 99999, are
                         ' not checked. They stay in the normal color and are never counted.
                         blError = m_dataTable.Rows(i)("ReadOnly") = 1 Or _
-                            (m_dataTable.Rows(i)("PCValue")) = 999999L Or _
-                            (m_dataTable.Rows(i)("Adress") = 99999L)
+                            (m_dataTable.Rows(i)("PCValue")) = PCDATA_MAX Or _
+                            (m_dataTable.Rows(i)("Adress") = NO_ADRESS)
                         If Not blError Then
                             m_tParameter.Max = ChgDBItemToLong(m_dataTable.Rows(i)("Max"))
                             m_tParameter.Min = ChgDBItemToLong(m_dataTable.Rows(i)("Min"))
@@ -591,9 +588,7 @@ Partial Public Class mainForm
                 Exit Sub
             End If
             'Reverse of mask
-            Dim i As Integer
-            i = e.RowIndex
-            MaskCellDoubleClick(i, dgv)
+            MaskCellDoubleClick(e.RowIndex, dgv)
         Catch ex As Exception
             MessageOutPut(ex.Message, MessageOutNum)
         End Try
@@ -686,7 +681,7 @@ Partial Public Class mainForm
             m_dataTable.Rows(row)("PCValue") = mLong
 
             ' Shown as four hex digits, so 227 becomes "00E3".
-            DataGridView1.Rows(row).Cells("Value").Value = Format(m_dataTable.Rows(row)("PCValue"), "X4").ToString
+            DataGridView1.Rows(row).Cells("Value").Value = Format(m_dataTable.Rows(row)("PCValue"), "X4")
         Catch ex As Exception
             MessageOutPut(ex.Message, MessageOutNum)
         End Try

@@ -45,7 +45,7 @@ Partial Public Class mainForm
 
                         ' If the edited text equals the current text, the edit is dropped and no
                         ' validation, recalculation or recolouring runs.
-                        If CType(e.FormattedValue, Object) = CType(mDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue, Object) Then
+                        If e.FormattedValue = mDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue Then
                             mDataGridView.CancelEdit()
                             e.Cancel = True
                         Else
@@ -185,8 +185,8 @@ Partial Public Class mainForm
                                     End With
 
                                     '初期値と比較して文字色を変更する
-                                    If CType(mDataGridView.Rows(e.RowIndex).Cells("Value").Value, Object) _
-                                                        = CType(m_dataTable.Rows(e.RowIndex).Item("InitValue"), Object) Then
+                                    If mDataGridView.Rows(e.RowIndex).Cells("Value").Value _
+                                                        = m_dataTable.Rows(e.RowIndex).Item("InitValue") Then
                                         mDataGridView.Rows(e.RowIndex).Cells("Value").Style.ForeColor = m_CharColor(NORMAL_ITEM_COLOR)
                                     Else
                                         mDataGridView.Rows(e.RowIndex).Cells("Value").Style.ForeColor = m_CharColor(UPDATE_ITEM_COLOR)
@@ -246,7 +246,7 @@ Partial Public Class mainForm
                                         End If
 
                                         '初期値と比較して文字色を変更する
-                                        If CType(mDataGridView.Rows(e.RowIndex).Cells("Value").Value, Object) = CType(m_dataTable.Rows(e.RowIndex).Item("InitValue"), Object) Then
+                                        If mDataGridView.Rows(e.RowIndex).Cells("Value").Value = m_dataTable.Rows(e.RowIndex).Item("InitValue") Then
                                             mDataGridView.Rows(e.RowIndex).Cells("Value").Style.ForeColor = m_CharColor(NORMAL_ITEM_COLOR)
                                         Else
                                             mDataGridView.Rows(e.RowIndex).Cells("Value").Style.ForeColor = m_CharColor(UPDATE_ITEM_COLOR)
@@ -368,8 +368,8 @@ Partial Public Class mainForm
             wUnit = ""
             With m_tParameter
                 .AbbrName = "PVb"
-                .Min = -1999
-                .Max = 9999
+                .Min = INPUTMINVALUE
+                .Max = INPUTMAXVALUE
                 .FloatPoint = "PVd"
                 .Formula = 0
 
@@ -390,8 +390,8 @@ Partial Public Class mainForm
 
                     ' Rows whose Adress is 99999 or whose PCValue is 999999 are skipped here and
                     ' in the numeric loop below, so their cells are never rewritten.
-                    If m_dataTable.Rows(mRow).Item("Adress") = 99999L Then Continue For
-                    If m_dataTable.Rows(mRow).Item("PCValue") = 999999L Then Continue For
+                    If m_dataTable.Rows(mRow).Item("Adress") = NO_ADRESS Then Continue For
+                    If m_dataTable.Rows(mRow).Item("PCValue") = PCDATA_MAX Then Continue For
                     If (TypeOf DataGridView1.Rows(mRow).Cells("Value") Is DataGridViewComboBoxCell _
                                                 Or TypeOf DataGridView1.Rows(mRow).Cells("Value") Is DataGridViewButtonCell) Then
                         wPCInt = CInt(m_dataTable.Rows(mRow).Item("PCValue"))
@@ -438,8 +438,8 @@ Partial Public Class mainForm
             ' the grid.
             For mRow = 0 To DataGridView1.RowCount - 1
 
-                If m_dataTable.Rows(mRow).Item("Adress") = 99999L Then Continue For
-                If m_dataTable.Rows(mRow).Item("PCValue") = 999999L Then Continue For
+                If m_dataTable.Rows(mRow).Item("Adress") = NO_ADRESS Then Continue For
+                If m_dataTable.Rows(mRow).Item("PCValue") = PCDATA_MAX Then Continue For
 
                 ' Numeric control
                 If Not (TypeOf DataGridView1.Rows(mRow).Cells("Value") Is DataGridViewComboBoxCell _
@@ -463,7 +463,7 @@ Partial Public Class mainForm
                                 .Item("Value").Value = m_tParameter.ChangeToBinary( _
                                                        CLng(m_dataTable.Rows(mRow).Item("PCValue")), 4)
                             ElseIf m_dataTable.Rows(mRow).Item("Formula") = 11 Then 'Hex
-                                .Item("Value").Value = Format(m_dataTable.Rows(mRow).Item("PCValue"), "X4").ToString
+                                .Item("Value").Value = Format(m_dataTable.Rows(mRow).Item("PCValue"), "X4")
 
                             ElseIf m_dataTable.Rows(mRow).Item("Formula") = 12 Then
                                 ' Formula 12 shows PCValue as the single character with that code.
@@ -503,14 +503,14 @@ Partial Public Class mainForm
                             m_tParameter.PCValue = m_tParameter.Min
                             m_tParameter.Value = m_tParameter.FormulaToValue()
                             m_dataTable.Rows(mRow).Item("InpMin") = m_tParameter.FormatValue()
-                            wFPStr = m_tParameter.FormatValue().ToString
+                            wFPStr = m_tParameter.FormatValue()
 
                             ' From here on m_tParameter holds the Max conversion, so the Value
                             ' cell must already have been written above.
                             m_tParameter.PCValue = m_tParameter.Max
                             m_tParameter.Value = m_tParameter.FormulaToValue()
                             m_dataTable.Rows(mRow).Item("InpMax") = m_tParameter.FormatValue()
-                            wMaxMinStr = m_tParameter.FormatValue().ToString
+                            wMaxMinStr = m_tParameter.FormatValue()
 
                         ElseIf m_dataTable.Rows(mRow).Item("Formula") = 8 Then 'ADC
                             m_dataTable.Rows(mRow).Item("InpMin") = 0.0R
@@ -535,12 +535,12 @@ Partial Public Class mainForm
                             m_dataTable.Rows(mRow).Item("InpMin") = m_dataTable.Rows(mRow).Item("Min")
                             m_dataTable.Rows(mRow).Item("InpMax") = m_dataTable.Rows(mRow).Item("Max")
 
-                            wFPStr = Format(m_dataTable.Rows(mRow).Item("Min"), "X4").ToString
-                            wMaxMinStr = Format(m_dataTable.Rows(mRow).Item("Max"), "X4").ToString
+                            wFPStr = Format(m_dataTable.Rows(mRow).Item("Min"), "X4")
+                            wMaxMinStr = Format(m_dataTable.Rows(mRow).Item("Max"), "X4")
                         End If
                         ' For example, hex limits 0 and 255 with no unit give "0000～00FF ".
                         wAllRange = wFPStr & "～" & wMaxMinStr & " " & wUnit
-                        If m_dataTable.Rows(mRow).Item("Adress") = 99999L Then
+                        If m_dataTable.Rows(mRow).Item("Adress") = NO_ADRESS Then
                             DataGridView1.Rows(mRow).Cells.Item("Unit").Value = ""
                         Else
                             DataGridView1.Rows(mRow).Cells.Item("Unit").Value = wUnit
@@ -740,16 +740,16 @@ Partial Public Class mainForm
             If arrayLines.Length >= 2 Then
                 ' Only the text between the first and second colon is shown, padded or cut to
                 ' exactly 20 characters. "PILC: AB" shows "AB" followed by 18 spaces.
-                PILCToolStripStatusLabel.Text = (arrayLines(1).Trim & Space(20)).Substring(0, 20)
+                PILCToolStripStatusLabel.Text = (arrayLines(1).Trim & Space(MOD_PILC_LEN)).Substring(0, MOD_PILC_LEN)
             Else
-                PILCToolStripStatusLabel.Text = Space(20)
+                PILCToolStripStatusLabel.Text = Space(MOD_PILC_LEN)
             End If
 
             arrayLines = SerNoStr.Split(":"c)
             If arrayLines.Length >= 2 Then
-                SerNoToolStripStatusLabel.Text = (arrayLines(1).Trim & Space(10)).Substring(0, 10)
+                SerNoToolStripStatusLabel.Text = (arrayLines(1).Trim & Space(MOD_SERNO_LEN)).Substring(0, MOD_SERNO_LEN)
             Else
-                SerNoToolStripStatusLabel.Text = Space(10)
+                SerNoToolStripStatusLabel.Text = Space(MOD_SERNO_LEN)
             End If
 
             Do

@@ -28,7 +28,7 @@ Partial Public Class mainForm
             ' アドレス40114をリード
             '--------------------------------------------------------
             m_sendMBC.Init()
-            m_sendMBC.createFunctionCode03_04(3, 1, 40114, 1) '03 read holding register
+            m_sendMBC.createFunctionCode03_04(FUNCTION_CODE_03, 1, FROMCTRLADRESS, 1) '03 read holding register
             ' A function 03 request is address, function, start (2 bytes), count (2) and CRC (2),
             ' so 8 bytes. Any other length means the frame was not built, and nothing is sent.
             If m_sendMBC.sendBufferByte.Length <> 8 Then
@@ -36,7 +36,7 @@ Partial Public Class mainForm
                 Exit Function
             End If
             If RcvSendRetry(1) Then
-                CtrlFROMState = m_sendMBC.ReadWordData(ChangeAdress(40114))
+                CtrlFROMState = m_sendMBC.ReadWordData(ChangeAdress(FROMCTRLADRESS))
             End If
         Catch ex As Exception
             MessageOutPut(ex.Message, MessageOutNum)
@@ -67,7 +67,7 @@ Partial Public Class mainForm
             sendData(0) = ctrlValue
             ' Writes the single register with function 10 (write multiple registers), carrying one
             ' word.
-            m_sendMBC.createFunctionCode10(1, 40114, 1, sendData) '10 Write multiple registers
+            m_sendMBC.createFunctionCode10(1, FROMCTRLADRESS, 1, sendData) '10 Write multiple registers
             ' False when the send or the reply fails, as for a closed port or an exception.
             SendFROMCtrlState = RcvSendRetry(2)
         Catch ex As Exception
@@ -85,16 +85,16 @@ Partial Public Class mainForm
             Dim i As Integer = 0
             ' SendFlag is True only while this wait runs.
             SendFlag = True
-            If MessageOutNum > 1 Then Timer1_Tick(Nothing, Nothing)
+            If MessageOutNum > MessageOutKind.LogOnly Then Timer1_Tick(Nothing, Nothing)
             ' The limit is 400 passes of a 1 ms sleep. And evaluates both operands each pass.
-            While (i < 400) And (SerialPort1.BytesToWrite > 0)
-                Others.Sleep(1)    '1mSec待つ
+            While (i < SENDWAITNUM) And (SerialPort1.BytesToWrite > 0)
+                Others.Sleep(SENDWAITTIME)    '1mSec待つ
                 i = i + 1
             End While
             SendFlag = False
             ' i reaches 400 only when the count ran out, so a buffer that empties during the last
             ' sleep still counts as a timeout.
-            If i = 400 Then    'timeout
+            If i = SENDWAITNUM Then    'timeout
                 Return False
             End If
             Return True
@@ -111,15 +111,15 @@ Partial Public Class mainForm
         Try
             ' RecvFlag is True only while this wait runs.
             RecvFlag = True
-            If MessageOutNum > 1 Then Timer1_Tick(Nothing, Nothing)
+            If MessageOutNum > MessageOutKind.LogOnly Then Timer1_Tick(Nothing, Nothing)
             ' Ends as soon as the first byte of the reply is in the buffer, not when the whole
             ' reply has arrived. The limit is 400 passes of a 1 ms sleep.
-            While (i < 400) And (SerialPort1.BytesToRead <= 0)
-                Others.Sleep(1)    '1mSec待つ
+            While (i < RECVWAITNUM) And (SerialPort1.BytesToRead <= 0)
+                Others.Sleep(RECVWAITTIME)    '1mSec待つ
                 i = i + 1
             End While
             RecvFlag = False
-            If i >= 400 Then      'timeout
+            If i >= RECVWAITNUM Then      'timeout
                 Return False
             End If
             Return True
@@ -225,7 +225,7 @@ Partial Public Class mainForm
             'データグリッドの初期化
             DataGridView1.AllowUserToOrderColumns = True
             DataGridView1.Font = m_newFont
-            DataGridView1.RowTemplate.MinimumHeight = 28
+            DataGridView1.RowTemplate.MinimumHeight = GRIDROWHEIGHT
 
             ' Column order is fixed: Mask 0, AbbrName 1, Name 2, Value 3, Unit 4, Range 5.
             ' gridColumnWidth uses the same indexes, and DataGridView1(3, n) elsewhere means
@@ -323,7 +323,7 @@ Partial Public Class mainForm
                     .Item("Name", RowNum).Value = m_dataTable.Rows(i).Item("Name")
                     ' Any one of ReadOnly = 1, Adress 99999 or PCValue 999999 makes the value
                     ' read-only and shows "-".
-                    ReadOnlyFlag = (m_dataTable.Rows(i).Item("ReadOnly") = 1 Or m_dataTable.Rows(i).Item("Adress") = 99999L Or m_dataTable.Rows(i).Item("PCValue") = 999999L)
+                    ReadOnlyFlag = (m_dataTable.Rows(i).Item("ReadOnly") = 1 Or m_dataTable.Rows(i).Item("Adress") = NO_ADRESS Or m_dataTable.Rows(i).Item("PCValue") = PCDATA_MAX)
                     If ReadOnlyFlag = True Then
                         .Item("Value", RowNum).Value = "-"
                         .Item("Value", RowNum).Style.ForeColor = m_CharColor(READONLY_ITEM_COLOR)
@@ -331,7 +331,7 @@ Partial Public Class mainForm
                         .Item("Value", RowNum).ReadOnly = True
 
                     ElseIf m_dataTable.Rows(i).Item("AttrString").ToString.Equals("") = False Then
-                        If m_dataTable.Rows(i).Item("PCValue") = 999999L Then
+                        If m_dataTable.Rows(i).Item("PCValue") = PCDATA_MAX Then
                             .Item("Value", RowNum).Value = "-"
                             .Item("Value", RowNum).Style.ForeColor = m_CharColor(READONLY_ITEM_COLOR)
                             .Item("Value", RowNum).ReadOnly = True
@@ -393,7 +393,7 @@ Partial Public Class mainForm
                         MessageOutPut(ex.Message, MessageOutNum)
                     End Try
                     ' Address 99999 rows are left out of the address table and the address bounds.
-                    If DataAddress <> 99999 Then
+                    If DataAddress <> NO_ADRESS Then
                         ' This Add is outside the inner Try. A repeated address ends the whole
                         ' setup, so no special rows are looked up and no handlers are attached.
                         m_AdressHashtable.Add(DataAddress, i)

@@ -162,9 +162,9 @@ Partial Public Class mainForm
 
             i = 0
             'mReadportEventが構わないので200*2msまで待つ
-            While Not mReadportEvent And i < 200
+            While Not mReadportEvent And i < WAITNUM
                 i = i + 1
-                Call Sleep(2)
+                Call Sleep(WAITTIME)
                 ' DoEvents keeps the form responsive while waiting on the UI thread, so other
                 ' handlers can run inside this loop.
                 Application.DoEvents()

@@ -329,7 +329,7 @@ Partial Public Class mainForm
         'マイナス値を取得する場合 
         If mValue < 0 Then
             ' Two's-complement form of a 16-bit word: -1 becomes 65535 and -32768 becomes 32768.
-            ChangeValueToMachine = CUShort(65536L + mValue)
+            ChangeValueToMachine = CUShort(MAXINT + mValue)
         Else
             ChangeValueToMachine = CUShort(mValue)
         End If

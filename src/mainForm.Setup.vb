@@ -175,7 +175,7 @@ Partial Public Class mainForm
 
             ' Limits a batch to 1 to 60 words. The send loop relies on this so that a batch fits
             ' in its 129-element word buffer.
-            If RECVSENDWORD_MAX <= 0 Or RECVSENDWORD_MAX > 60 Then RECVSENDWORD_MAX = 60
+            If RECVSENDWORD_MAX <= 0 Or RECVSENDWORD_MAX > WORD_MAX Then RECVSENDWORD_MAX = WORD_MAX
         Catch ex As Exception
             MessageOutPut(ex.Message, AdjModule.MessageOutNum)
         End Try
@@ -233,8 +233,8 @@ Partial Public Class mainForm
             If m_ModeSelect = 1 Then
                 ' Pads or cuts the text to exactly 20 characters, giving "PXF*" followed by 16
                 ' spaces.
-                PILCToolStripStatusLabel.Text = ("PXF*" & Space(20)).Substring(0, 20)
-                SerNoToolStripStatusLabel.Text = Space(10)
+                PILCToolStripStatusLabel.Text = ("PXF*" & Space(MOD_PILC_LEN)).Substring(0, MOD_PILC_LEN)
+                SerNoToolStripStatusLabel.Text = Space(MOD_SERNO_LEN)
             End If
             Me.ActiveControl = Me.DataGridView1
 
@@ -291,7 +291,7 @@ Partial Public Class mainForm
                 .Font = m_newFont
                 .TabStop = True
                 .TabIndex = 4
-                .ItemHeight = 24
+                .ItemHeight = TREEITEMHEIGHT
                 .ShowPlusMinus = True
                 .ShowRootLines = True
             End With
@@ -357,7 +357,7 @@ Partial Public Class mainForm
             If SerialPort1.IsOpen Then SerialPort1.Close()
             '送信CPU局番に対応するSerial Portをオープンする
             If IsNothing(m_sendMBC.portNo) Or Trim(m_sendMBC.portNo).Equals("") Then
-                MessageOutPut(GetXMLMessage("SerialPortMessage"), MessageOutNum.OutPutOnly)
+                MessageOutPut(GetXMLMessage("SerialPortMessage"), MessageOutKind.OutPutOnly)
                 Connect = False
                 Exit Function
             End If
@@ -413,7 +413,7 @@ Partial Public Class mainForm
                 Exit Function
             End If
 
-            bRet = RcvCommand(3, stNo, 40900, 1)
+            bRet = RcvCommand(FUNCTION_CODE_03, stNo, AUTO_FIX_ADRESS, 1)
             If bRet = True Then
                 ' The flag is taken from byte 4 of the receive buffer after reading address 40900.
                 w_SndComFlg = m_sendMBC.recvBufferByte(4)
@@ -426,7 +426,7 @@ Partial Public Class mainForm
             ' with it cleared.
             If w_SndComFlg <> 0 Then
                 wWordData(0) = &H0
-                bRet = SndCommand(stNo, 40900, 1, wWordData)
+                bRet = SndCommand(stNo, AUTO_FIX_ADRESS, 1, wWordData)
                 If bRet = False Then
                     wRetBoolean = False
                     Exit Function
@@ -516,7 +516,7 @@ Partial Public Class mainForm
             If w_SndComFlg <> 0 Then   ' end or run
 
                 wWordData(0) = w_SndComFlg
-                bRet = SndCommand(stNo, 40900, 1, wWordData)
+                bRet = SndCommand(stNo, AUTO_FIX_ADRESS, 1, wWordData)
                 If bRet = False Then
                     wRetBoolean = False
                 End If
