@@ -5,8 +5,8 @@ Public Class AdjCForm
     ''' <summary>
     ''' The upper bound is 128, so each array holds 129 words, indices 0 to 128.
     ''' </summary>
-    Dim sendWordData(128) As UInt16
-    Dim ReadWordData(128) As UInt16
+    Dim sendWordData(DATA_ARRAY_MAX) As UInt16
+    Dim ReadWordData(DATA_ARRAY_MAX) As UInt16
 
     <System.Security.Permissions.UIPermission(System.Security.Permissions.SecurityAction.Demand, Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)> _
     Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean

@@ -55,8 +55,8 @@ Public Class AdjCTForm
 
     Private m_tFont As System.Drawing.Font
     Private pIndex As Integer = -1
-    Private sendWordData(128) As UInt16
-    Private ReadWordData(128) As UInt16
+    Private sendWordData(DATA_ARRAY_MAX) As UInt16
+    Private ReadWordData(DATA_ARRAY_MAX) As UInt16
     Private mPicture() As PictureBox
 
     ''' <summary>The input this form adjusts and its ZERO and SPAN instructions (AdjPFBForm gives its own).</summary>

@@ -167,12 +167,12 @@ Module AdjModule
 
     ''' <summary>Reads count holding registers from addr into data (function 03).</summary>
     Public Function ReadModBusValue(ByVal stNo As Integer, ByVal addr As Integer, ByVal count As Integer, ByVal data() As UShort) As Boolean
-        Return ReadRegisters(3, stNo, addr, count, data)
+        Return ReadRegisters(FUNCTION_CODE_03, stNo, addr, count, data)
     End Function
 
     ''' <summary>Reads count input registers from addr into data (function 04).</summary>
     Public Function Read04HModBusValue(ByVal stNo As Integer, ByVal addr As Integer, ByVal count As Integer, ByVal data() As UShort) As Boolean
-        Return ReadRegisters(4, stNo, addr, count, data)
+        Return ReadRegisters(FUNCTION_CODE_04, stNo, addr, count, data)
     End Function
 
     Private Function ReadRegisters(ByVal funCode As Byte, ByVal stNo As Integer, ByVal addr As Integer, ByVal count As Integer, ByVal data() As UShort) As Boolean

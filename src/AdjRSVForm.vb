@@ -8,8 +8,8 @@ Public Class AdjRSVForm
     ''' <summary>
     ''' Only element 0 is used, since each write sends one word.
     ''' </summary>
-    Private sendWordData(128) As UShort
-    Private ReadWordData(128) As UShort
+    Private sendWordData(DATA_ARRAY_MAX) As UShort
+    Private ReadWordData(DATA_ARRAY_MAX) As UShort
 
     Private mPicture() As PictureBox
     <System.Security.Permissions.UIPermission(System.Security.Permissions.SecurityAction.Demand, Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)> _

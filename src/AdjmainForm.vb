@@ -5,11 +5,11 @@ Imports System.Globalization
 
 Public Class AdjmainForm
     Private SpecButtons As Button()
-    Private sendWordData(128) As UShort
+    Private sendWordData(DATA_ARRAY_MAX) As UShort
     ''' <summary>
     ''' Dim with upper bound 128 gives 129 words, index 0 to 128.
     ''' </summary>
-    Private ReadWordData(128) As UShort '读温度调节器的数据
+    Private ReadWordData(DATA_ARRAY_MAX) As UShort '读温度调节器的数据
     Public MessageOutNum As Integer = 3
     Sub New()
         ' 此调用是设计器所必需的。
@@ -126,8 +126,8 @@ Public Class AdjmainForm
             SetSerialPortName(1)
             m_sendMBC.portNo = cmbPortName.Text
             CommunicationResult.Text = ""
-            PILCToolStripStatusLabel.Text = Space(20)
-            SerNoToolStripStatusLabel.Text = Space(10)
+            PILCToolStripStatusLabel.Text = Space(MOD_PILC_LEN)
+            SerNoToolStripStatusLabel.Text = Space(MOD_SERNO_LEN)
             ' The loop starts at 1, so only BtnSpecUpLoad is usable at start. Upload enables
             ' BtnSpec (index 1), and BtnSpec enables BtnSpecInit (index 2), which fixes the order
             ' of the three steps.
@@ -401,7 +401,7 @@ Public Class AdjmainForm
                 End If
 
                 'Version
-                ret = Read04HModBusValue(1, 30017, 4, ReadWordData)
+                ret = Read04HModBusValue(1, MOD_ADR_VER, MOD_VER_LEN, ReadWordData)
                 If ret = False Then
                     mWaitingForm.Close()
                     MessageOutPut(m_mainForm.CommunicationResult.Text, 5)
@@ -418,7 +418,7 @@ Public Class AdjmainForm
                 ' The four-character version is compared with "F10 " under ja-JP rules, ignoring
                 ' case. The trailing space is part of the key. A version that sorts below it keeps
                 ' the older table values.
-                If d.Compare(g_Pilc.m_ver.ToUpper(), "F10 ", CompareOptions.IgnoreCase) < 0 Then
+                If d.Compare(g_Pilc.m_ver.ToUpper(), COMP_VER, CompareOptions.IgnoreCase) < 0 Then
                     dbTableConvert(m_InitTable, "NO", "78", "CValue", "6")
                     dbTableConvert(m_InitTable, "NO", "79", "CValue", "7")
                     dbTableConvert(m_dataTable, "AbbrName", "LEV1", "PCValue", "3")
@@ -490,7 +490,7 @@ Public Class AdjmainForm
             ' Older versions get LEV1 to LEV3 as 3, 4, 5 and LEV4, LEV5 as 6, 7. Newer versions
             ' get 110 to 114. Model 4 gets 0 for LEV4 and LEV5 in both cases. A name missing from
             ' m_AbbrNameHashtable gives CInt(Nothing) = 0, which addresses row 0.
-            If c.Compare(SoftVer.ToUpper(), "F10 ", CompareOptions.IgnoreCase) < 0 Then
+            If c.Compare(SoftVer.ToUpper(), COMP_VER, CompareOptions.IgnoreCase) < 0 Then
                 index = CInt(m_AbbrNameHashtable.Item("LEV1"))
                 m_dataTable.Rows(index).Item("PCValue") = 3
                 index = CInt(m_AbbrNameHashtable.Item("LEV2"))

@@ -16,8 +16,8 @@ Public Class ModBusComm
     ''' Both arrays have 129 slots (0 to 128). A write can never need more than 127, because its
     ''' byte count must fit in a single byte.
     ''' </summary>
-    Public WriteWordData(128) As UInt16
-    Public ReadWordData(128) As UInt16
+    Public WriteWordData(DATA_ARRAY_MAX) As UInt16
+    Public ReadWordData(DATA_ARRAY_MAX) As UInt16
     Public WordDataLength As UInt16
     Public sendBufferByte(0) As Byte
     Public recvBufferByte(0) As Byte
@@ -54,7 +54,7 @@ Public Class ModBusComm
             StationNo = sendStationNo
             fullAddress = sendAddress
             Address = ChangeAdress(sendAddress)
-            FunctionCode = 16
+            FunctionCode = FUNCTION_CODE_10
             WordDataLength = sendLength
 
             sendWordData.CopyTo(WriteWordData, 0)
@@ -123,9 +123,9 @@ Public Class ModBusComm
             ' The function code comes from the address range, not from funCode. Addresses 40000 to
             ' 49999 use 3 (holding registers) and all others use 4 (input registers).
             If (sendAddress \ 10000 = 4) Then
-                FunctionCode = 3
+                FunctionCode = FUNCTION_CODE_03
             Else
-                FunctionCode = 4
+                FunctionCode = FUNCTION_CODE_04
             End If
             WordDataLength = sendWordDatalen
 
@@ -175,7 +175,7 @@ Public Class ModBusComm
 
             ' A normal reply echoes 8 bytes. A 5-byte reply is accepted only as an exception
             ' reply, and that branch exits before bytes 4 to 7 are read.
-            If recvBufferByte.Length <> 8 And recvBufferByte.Length <> 5 Then
+            If recvBufferByte.Length <> FUNCTION_10_LENTH And recvBufferByte.Length <> FUNCTION_ERROR_LENTH Then
                 InfoText = GetXMLMessage("errorDataAnswer")
                 ErrorNo = 1
                 recvFunctionCode10 = False
@@ -192,7 +192,7 @@ Public Class ModBusComm
             If recvBufferByte(1) <> FunctionCode Then
                 ' The device signals an exception by returning the function code plus 0x80,
                 ' followed by an error code in byte 2.
-                If recvBufferByte(1) = FunctionCode + 128 Then
+                If recvBufferByte(1) = FunctionCode + FUNCTION_ERROR_CODE Then
 
                     ErrorNo = 11
                     ' recvFunctionErrorCode always returns False, so an exception reply always
@@ -207,7 +207,7 @@ Public Class ModBusComm
             End If
 
             ' Only an exception reply may be 5 bytes long; a normal one echoes all 8.
-            If recvBufferByte.Length <> 8 Then
+            If recvBufferByte.Length <> FUNCTION_10_LENTH Then
                 InfoText = GetXMLMessage("errorDataAnswer")
                 ErrorNo = 1
                 recvFunctionCode10 = False
@@ -318,7 +318,7 @@ Public Class ModBusComm
             End If
 
             If recvBufferByte(1) <> FunctionCode Then
-                If recvBufferByte(1) = FunctionCode + 128 Then
+                If recvBufferByte(1) = FunctionCode + FUNCTION_ERROR_CODE Then
                     ErrorNo = 11
                     recvFunctionCode03_04 = recvFunctionErrorCode()
                     Exit Function
@@ -568,11 +568,11 @@ Public Class ModBusComm
         Dim readDataLen As Integer
         recvFunctionEnd = False
         'Modbus Answer
-        If recvBufferByte.Length < 5 Then Return False
+        If recvBufferByte.Length < FUNCTION_ERROR_LENTH Then Return False
         If recvBufferByte(1) <> FunctionCode Then
 
-            If recvBufferByte(1) = FunctionCode + 128 Then
-                If recvBufferByte.Length >= 5 Then Return True
+            If recvBufferByte(1) = FunctionCode + FUNCTION_ERROR_CODE Then
+                If recvBufferByte.Length >= FUNCTION_ERROR_LENTH Then Return True
                 Return False
             End If
             Return False
@@ -580,17 +580,17 @@ Public Class ModBusComm
 
         recvFunctionEnd = False
         Select Case recvBufferByte(1)
-            Case 3, 4
+            Case FUNCTION_CODE_03, FUNCTION_CODE_04
                 readDataLen = recvBufferByte(2)
                 ' The data length is the byte count plus 5 framing bytes.
                 If recvBufferByte.Length >= readDataLen + 5 Then
                     recvFunctionEnd = True
                 End If
 
-            Case 16
+            Case FUNCTION_CODE_10
                 ' A write reply is always an 8-byte echo. Any other function code never reports
                 ' complete.
-                If recvBufferByte.Length >= 8 Then
+                If recvBufferByte.Length >= FUNCTION_10_LENTH Then
                     recvFunctionEnd = True
                 End If
 

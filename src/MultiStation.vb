@@ -369,7 +369,7 @@ Public Class MultiStation
             My.Application.DoEvents()
 
             SaveMessageOutNum = MessageOutNum
-            MessageOutNum = 1
+            MessageOutNum = MessageOutKind.LogOnly
             StopFlag = False
 
             ' A tick still being edited is committed first so the loop below reads the value the

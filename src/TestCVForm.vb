@@ -4,8 +4,8 @@ Imports System.Security.Permissions
 Public Class TestCVForm
     Dim m_tFont As Font
     Dim pIndex As Int32 = -1
-    Dim sendWordData(128) As UInt16
-    Dim ReadWordData(128) As UInt16
+    Dim sendWordData(DATA_ARRAY_MAX) As UInt16
+    Dim ReadWordData(DATA_ARRAY_MAX) As UInt16
     Dim mPicture() As PictureBox, mEditBox() As TextBox
     Dim mInit As Int32 = -1
     Dim mTC As Int64 = -1

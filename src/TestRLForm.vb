@@ -9,8 +9,8 @@ Public Class TestRLForm
     Private m_tFont As Font
     Private pIndex As Integer = -1
 
-    Dim sendWordData(128) As UShort
-    Dim ReadWordData(128) As UShort
+    Dim sendWordData(DATA_ARRAY_MAX) As UShort
+    Dim ReadWordData(DATA_ARRAY_MAX) As UShort
 
     Private mPicture() As PictureBox
 

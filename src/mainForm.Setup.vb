@@ -276,12 +276,10 @@ Partial Public Class mainForm
     End Sub
     ' グループツリーの初期化をす
     Private Sub InitGroupTreeView(ByVal mLanguage As String)
-        Dim mWork As String = ""
         Dim i As Integer
         Try
             ' グループツリーの作成
             'ツリーのコンテナーとなるTreeViewクラス
-            mWork = "" + mLanguage + "\\Group.XML"
             Dim xmlDoc As XmlDocument = New XmlDocument()
             xmlDoc.LoadXml(My.Resources.Group)
             m_groupTreeView = New GroupTreeView(xmlDoc)
@@ -385,7 +383,7 @@ Partial Public Class mainForm
         Dim w_SndComFlg As UInt16
         Dim bRet As Boolean
         Dim bRet2 As Boolean
-        Dim wWordData(128) As UInt16
+        Dim wWordData(DATA_ARRAY_MAX) As UInt16
         Dim wStartADRESS As UInt16
         Dim wRetBoolean As Boolean = False
 

@@ -9,8 +9,7 @@ Namespace My
         Private m_xmlComboboxFileName As String = ""
 
         Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
-            Dim executingAssembly As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly()
-            AdjModule.ver = executingAssembly.GetName.Version
+            AdjModule.ver = System.Reflection.Assembly.GetExecutingAssembly().GetName.Version
             Others.CONSTVER += AdjModule.ver.ToString.Substring(0, AdjModule.ver.ToString.Length - 2)
 
             Others.m_newFont = My.Settings.Font
@@ -20,9 +19,9 @@ Namespace My
             ' The language folder is looked up relative to the working directory. If it is
             ' missing, the setting falls back to English, which is saved on exit because
             ' SaveMySettingsOnExit is True.
-            If System.IO.Directory.Exists("" & Others.m_Language) = False Then
-                Others.m_Language = "English"
-                My.Settings.Language = "English"
+            If System.IO.Directory.Exists(Others.CONSTPATH & Others.m_Language) = False Then
+                Others.m_Language = Others.E_LANG
+                My.Settings.Language = Others.E_LANG
             End If
 
             ' Order matters: SetXMLMessage reads xmlMessagesDoc, which loadXmlFile fills.
