@@ -67,7 +67,7 @@ Public Class AdjCForm
         m_tFont = My.Settings.Font
     End Sub
 
-    Private Sub SpecForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub AdjCForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim tmpMsg As String
         Dim tmpCommand As String
         ' Adjust stays disabled until OK has read the current values and begun a step.
@@ -389,7 +389,7 @@ Public Class AdjCForm
     ''' Any close while mCloseFlag is False, such as the title bar close or the Close call after a
     ''' failed clear, runs the Break handler so the saved registers are written back.
     ''' </summary>
-    Private Sub Form1_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub AdjCForm_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Try
             If mCloseFlag = False Then
                 Call Break_Button_Click(sender, e)

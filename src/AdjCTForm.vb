@@ -69,7 +69,7 @@ Public Class AdjCTForm
         Return {40, 41}
     End Function
 
-    Private Sub SpecForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AdjCTForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = CStr(m_AdjTable.Rows(AdjIndex)("ATITLE") + " adjustment")
         Me.TitLabel.Text = Me.Text
@@ -213,7 +213,7 @@ Public Class AdjCTForm
         End Try
     End Sub
 
-    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub AdjCTForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             ' Any other close, such as the title bar button or Alt+F4, still resets the
             ' controller's test mode through the Break handler.

@@ -106,7 +106,7 @@ Module AdjModule
     Public m_AdjMainForm As AdjmainForm
     ''' <summary>Row of m_AdjTable for the open adjust form: 0-5 AdjCForm, 6 RSV, 7 CT, 8 PFB.</summary>
     Public AdjIndex As Integer
-    ''' <summary>O1C, O1V, O2C, O2V, O2TC, O2TV, RSV, CT, PFB (AdjmainForm.Form1_Load).</summary>
+    ''' <summary>O1C, O1V, O2C, O2V, O2TC, O2TV, RSV, CT, PFB (AdjmainForm.AdjmainForm_Load).</summary>
     Public AdjButtons() As Button
     ''' <summary>O1R, O1S, O1C, O1V, O2R, O2S, O2C, O2V, O2TC, O2TV, RSV, CT, PFB, Di, Do13, Do45.</summary>
     Public TestButtons() As Button

@@ -55,7 +55,7 @@ Public Class AdjRSVForm
         m_tFont = My.Settings.Font
     End Sub
 
-    Private Sub SpecForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub AdjRSVForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim s As String, str As String
         ' AdjIndex selects the m_AdjTable row that supplies the title and terminal text.
         Me.Text = m_AdjTable.Rows(AdjIndex).Item("ATITLE") + " adjustment"
@@ -208,7 +208,7 @@ Public Class AdjRSVForm
         End Try
     End Sub
 
-    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub AdjRSVForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             ' Closing by any other route, such as the title bar or a failed clear on the last
             ' step, still sends the clear through the Break path.

@@ -103,7 +103,7 @@ Public Class AdjmainForm
     ''' <summary>
     ''' Declining the prompt cancels the close. Confirming also closes m_mainForm.
     ''' </summary>
-    Private Sub mainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub AdjmainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If MessageBox.Show(GetXMLMessage("CloseConfirmMessage"), Text, MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
             e.Cancel = True
             Exit Sub
@@ -112,7 +112,7 @@ Public Class AdjmainForm
     End Sub
 
     'ロジック
-    Private Sub Form1_Load(ByVal sender As System.Object, _
+    Private Sub AdjmainForm_Load(ByVal sender As System.Object, _
                  ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         Try
@@ -178,7 +178,7 @@ Public Class AdjmainForm
         End Try
     End Sub
 
-    Private Sub Form1_FormClosed(ByVal sender As System.Object, _
+    Private Sub AdjmainForm_FormClosed(ByVal sender As System.Object, _
                  ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Try
             m_mainForm.Close()
@@ -279,7 +279,7 @@ Public Class AdjmainForm
         End Try
     End Sub
 
-    Private Sub mainForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AdjmainForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
     Private Sub HelpToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem2.Click
@@ -301,7 +301,7 @@ Public Class AdjmainForm
         End Try
     End Sub
 
-    Private Sub mainForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub AdjmainForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Try
             ' A mode of 2 is reset to 0 when the form is first shown. Other values are left as
             ' they are.

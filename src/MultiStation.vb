@@ -601,7 +601,7 @@ Public Class MultiStation
 
     End Sub
 
-    Private Sub BtnClear_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnClear.Click
+    Private Sub BtnClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnClear.Click
 
         Dim i As Integer
 

@@ -50,7 +50,7 @@ Public Class StationSelect
         m_tFont = My.Settings.Font
     End Sub
 
-    Private Sub UserOptionsForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub StationSelect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ComboBoxStation.Items.Clear()
         ComboBoxStation.BeginUpdate()
         ' Item text is station number, so index = station - 1.

@@ -71,7 +71,7 @@ Public Class TestCVForm
         m_tFont = My.Settings.Font
     End Sub
 
-    Private Sub SpecForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub TestCVForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim mHelpMsg As String
         Dim mTitle, mUnit As String
         Dim mMsg() As String
@@ -209,7 +209,7 @@ Public Class TestCVForm
         End If
     End Sub
 
-    Private Sub Form1_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub TestCVForm_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             ' Closing by any other route still sends the end command. Any exception here is
             ' swallowed so closing always completes.

@@ -1,7 +1,7 @@
 Partial Public Class TestDoForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub SpecForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub TestDoForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim mIndex As Integer
         Dim i As Integer
         Dim j As Integer
@@ -317,7 +317,7 @@ Partial Public Class TestDoForm
     ''' Closing by any route other than EndBtn_Click still sends the clear command, because
     ''' mCloseFlag is still False then.
     ''' </summary>
-    Private Sub Form1_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub TestDoForm_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Any exception raised while clearing is swallowed, so closing the form is never
         ' interrupted.
         Try

@@ -85,7 +85,7 @@ Public Class TestRLForm
         m_tFont = My.Settings.Font
     End Sub
 
-    Private Sub SpecForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub TestRLForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '
         Me.Text = m_TestTable.Rows(AdjModule.TestIndex).Item("ATITLE") 'Test Title
         TitLabel.Text = Me.Text
@@ -129,7 +129,7 @@ Public Class TestRLForm
 
         mTimerMaximum = 32
         '
-    End Sub 'SpecForm_Load
+    End Sub 'TestRLForm_Load
 
     Private Sub Btn0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn0.Click
         '
@@ -200,7 +200,7 @@ Public Class TestRLForm
         End If
     End Sub
 
-    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub TestRLForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Any exception here is dropped, so closing always completes.
         Try
             ' Closing from the title bar still sends the end command; the flag set by EndBtn_Click

@@ -34,7 +34,7 @@ Public Class WaitingForm
     End Sub
 
 
-    Private Sub UserOptionsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub WaitingForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Resets the bar and counter so each showing starts empty.
         ProgressBar1.Minimum = 0
         ProgressBar1.Maximum = mTimerMaximum
