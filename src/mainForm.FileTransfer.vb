@@ -372,7 +372,7 @@ Partial Public Class mainForm
         Dim retFlag As Boolean = False
         Dim i As Long
         Dim wordCount As Long
-        Dim wordCount2 As Long
+        Dim wAdress As Long
         Dim startAdr As Long
         Dim nextFlag As Boolean
         Try
@@ -388,37 +388,37 @@ Partial Public Class mainForm
             End If
 
             wordCount = 0
-            wordCount2 = m_minAdress
+            wAdress = m_minAdress
             nextFlag = False
             Call ProgressBarInit()
             ' Walks every address from m_minAdress to m_maxAdress and packs runs of consecutive
             ' mapped addresses into blocks of at most RECVSENDWORD_MAX words, with one read
             ' request per block. Example: range 100 to 105, addresses 100-102 and 104-105 mapped,
             ' maximum 2. The requests go out as (100,2), (102,1) and (104,2).
-            While wordCount2 <= m_maxAdress
-                ' When the block is already full, wordCount2 is not advanced, so the current
+            While wAdress <= m_maxAdress
+                ' When the block is already full, wAdress is not advanced, so the current
                 ' address becomes the first word of the next block.
-                If Not AdjModule.m_AdressHashtable.Item(wordCount2) Is Nothing And wordCount < RECVSENDWORD_MAX Then
+                If Not AdjModule.m_AdressHashtable.Item(wAdress) Is Nothing And wordCount < RECVSENDWORD_MAX Then
                     If Not nextFlag Then
                         wordCount = 1
-                        startAdr = wordCount2
+                        startAdr = wAdress
                         nextFlag = True
                     Else
                         wordCount += 1
                     End If
-                    wordCount2 += 1
+                    wAdress += 1
                     ' On the last address the loop falls through instead of continuing, so the
                     ' final block is sent before the While ends.
-                    If wordCount2 <= m_maxAdress Then
+                    If wAdress <= m_maxAdress Then
                         Continue While
                     End If
                 End If
                 'メモリーマップのない場所
                 If wordCount <= 0 Then
-                    wordCount2 += 1
+                    wAdress += 1
                 Else
                     'Gridの必要な行以降を表示する
-                    SetProgressBar(wordCount2, 0)
+                    SetProgressBar(wAdress, 0)
                     '送信バッファをクリアする
                     m_sendMBC.Init()
                     ' 3 selects function 03, reading holding registers, for wordCount words
@@ -764,7 +764,6 @@ Partial Public Class mainForm
 
     Private Sub DownLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownLoad.Click, DownLoadToolStripMenuItem.Click
         Dim wFlag As Boolean
-        Dim lwBuffer(RECVSENDWORD_MAX) As UShort
         Dim stNo As Integer
 
         Try

@@ -123,7 +123,7 @@ Partial Public Class mainForm
                                     End With
 
                                     'Update StrValue
-                                    Dim wFCValue As Double = m_tParameter.FormulaRound()
+                                    m_tParameter.FormulaRound()
 
                                     myInputFlag = True
                                     Try
@@ -343,14 +343,13 @@ Partial Public Class mainForm
         Dim wPCFlag As Boolean
         Dim V As Double, Vswap1 As Double
         Dim wFPStr As String, wMaxMinStr As String
-        Dim wWidth As Integer
+        Dim wMajor As Integer
         wFPStr = ""
         wMaxMinStr = ""
 
         Dim wUnit As String
         Dim wPCValue As Long
         Dim wPCInt As Integer
-        Dim ErrMesg As String
         Dim wComboBoxCell As DataGridViewComboBoxCell
         Dim wButtonCell As DataGridViewButtonCell
 
@@ -420,14 +419,13 @@ Partial Public Class mainForm
                         ElseIf TypeOf DataGridView1.Rows(mRow).Cells("Value") Is DataGridViewButtonCell Then
                             wButtonCell = CType(DataGridView1.Rows(mRow).Cells("Value"), DataGridViewButtonCell)
                             Try
-                                ' A missing or non-numeric Tag falls back to a width of 0 for
+                                ' A missing or non-numeric Tag falls back to group 0 for
                                 ' getXMLComboItem.
-                                wWidth = CInt(wButtonCell.Tag)
+                                wMajor = CInt(wButtonCell.Tag)
                             Catch ex As Exception
-                                wWidth = 0
+                                wMajor = 0
                             End Try
-                            ErrMesg = getXMLComboItem(wWidth, wPCInt)
-                            DataGridView1.Rows(mRow).Cells("Value").Value = ErrMesg
+                            DataGridView1.Rows(mRow).Cells("Value").Value = getXMLComboItem(wMajor, wPCInt)
                         End If
                     End If
                 Next
@@ -689,7 +687,7 @@ Partial Public Class mainForm
         Dim ibuf() As String
         Dim str, PILCStr, SerNoStr As String
         Dim arrayLines() As String
-        Dim Adress As Integer
+        Dim mRow As Integer
 
         str = ""
         PILCStr = ""
@@ -762,10 +760,10 @@ Partial Public Class mainForm
                     ' row index.
                     If ibuf.Length = 2 Then
                         If Not m_AbbrNameHashtable(ibuf(0)) Is Nothing Then
-                            Adress = CInt(m_AbbrNameHashtable(ibuf(0)))
+                            mRow = CInt(m_AbbrNameHashtable(ibuf(0)))
                             ' A non-integer value throws and aborts the load with False, but rows
                             ' already written keep their new PCValue.
-                            m_dataTable.Rows(Adress).Item("PCValue") = CLng(ibuf(1))
+                            m_dataTable.Rows(mRow).Item("PCValue") = CLng(ibuf(1))
                         End If
 
                     End If

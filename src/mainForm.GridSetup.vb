@@ -135,9 +135,9 @@ Partial Public Class mainForm
     Public Sub InitdataGridTable(ByVal mLanguages As String)
         Dim i As Integer
         Dim ParameterDataSet As New DataSet
-        Dim DataSet As New DataSet
+        Dim DataDataSet As New DataSet
         Dim ParameterDataTable As DataTable
-        Dim DataTable As DataTable
+        Dim DataDataTable As DataTable
         Try
             Dim r As New System.IO.StringReader(My.Resources.ParameterData)
             ' InferSchema reads element text as String. The typed columns added below convert on
@@ -147,8 +147,8 @@ Partial Public Class mainForm
             Dim a As New StringReader(My.Resources.Data)
             ' Rows of Data are paired with rows of ParameterData by index. Data needs at least as
             ' many rows, in the same order. Otherwise the copy stops at the first missing row.
-            DataSet.ReadXml(a, XmlReadMode.InferSchema)
-            DataTable = DataSet.Tables(0)
+            DataDataSet.ReadXml(a, XmlReadMode.InferSchema)
+            DataDataTable = DataDataSet.Tables(0)
             m_dataTable.Clear()
             m_dataTable = ParameterDataSet.Tables(0)
 
@@ -178,22 +178,22 @@ Partial Public Class mainForm
             ' InpMin, InpMax and InitValue are not copied here and stay DBNull.
             For i = 0 To m_dataTable.Rows.Count - 1
                 With m_dataTable.Rows(i)
-                    .Item("Value") = DataTable.Rows(i).Item("Value")
-                    .Item("Unit") = DataTable.Rows(i).Item("Unit")
+                    .Item("Value") = DataDataTable.Rows(i).Item("Value")
+                    .Item("Unit") = DataDataTable.Rows(i).Item("Unit")
                     .Item("Range") = ""
-                    .Item("PCValue") = DataTable.Rows(i).Item("PCValue")
-                    .Item("Block") = DataTable.Rows(i).Item("Block")
-                    .Item("Adress") = DataTable.Rows(i).Item("Adress")
-                    .Item("FloatPoint") = DataTable.Rows(i).Item("FloatPoint")
-                    .Item("Min") = DataTable.Rows(i).Item("Min")
-                    .Item("Max") = DataTable.Rows(i).Item("Max")
-                    .Item("MinMax") = DataTable.Rows(i).Item("MinMax")
-                    .Item("Formula") = DataTable.Rows(i).Item("Formula")
-                    .Item("Recalculation") = DataTable.Rows(i).Item("Recalculation")
-                    .Item("dP") = DataTable.Rows(i).Item("dP")
-                    .Item("dPBit") = DataTable.Rows(i).Item("dPBit")
-                    .Item("ReadOnly") = DataTable.Rows(i).Item("ReadOnly")
-                    .Item("No") = DataTable.Rows(i).Item("No")
+                    .Item("PCValue") = DataDataTable.Rows(i).Item("PCValue")
+                    .Item("Block") = DataDataTable.Rows(i).Item("Block")
+                    .Item("Adress") = DataDataTable.Rows(i).Item("Adress")
+                    .Item("FloatPoint") = DataDataTable.Rows(i).Item("FloatPoint")
+                    .Item("Min") = DataDataTable.Rows(i).Item("Min")
+                    .Item("Max") = DataDataTable.Rows(i).Item("Max")
+                    .Item("MinMax") = DataDataTable.Rows(i).Item("MinMax")
+                    .Item("Formula") = DataDataTable.Rows(i).Item("Formula")
+                    .Item("Recalculation") = DataDataTable.Rows(i).Item("Recalculation")
+                    .Item("dP") = DataDataTable.Rows(i).Item("dP")
+                    .Item("dPBit") = DataDataTable.Rows(i).Item("dPBit")
+                    .Item("ReadOnly") = DataDataTable.Rows(i).Item("ReadOnly")
+                    .Item("No") = DataDataTable.Rows(i).Item("No")
                 End With
             Next
         Catch ex As Exception
@@ -471,7 +471,6 @@ Partial Public Class mainForm
         Dim i As Integer
         Dim j As Integer       '行
         Dim flag As Boolean
-        Dim DataFlag As Boolean
         Dim FirstFoundFlag As Boolean
         Dim BlockLen As Integer
         Dim BasicRowCount As Integer    '基本アドレスの行数 e.g.10000
@@ -480,7 +479,6 @@ Partial Public Class mainForm
         Try
             ' The length of mBlock is the prefix length compared against each Block.
             BasicRowCount = mBlock.Length
-            DataFlag = False
             FirstFoundFlag = False
             MinFoundRow = 0
             ' An empty mBlock throws here, and the grid is left unchanged.

@@ -375,14 +375,14 @@ Partial Public Class mainForm
         End Try
     End Function
 
-    Public Function SndData(ByVal stNo As Integer, ByVal pBool As Boolean) As Boolean
+    Public Function SndData(ByVal stNo As Integer, ByVal showProgress As Boolean) As Boolean
 
         Dim j As Long
         Dim wADRESS As Long
         Dim wss As Long
         Dim w_SndComFlg As UInt16
         Dim bRet As Boolean
-        Dim bRet2 As Boolean
+        Dim nextFlag As Boolean
         Dim wWordData(DATA_ARRAY_MAX) As UInt16
         Dim wStartADRESS As UInt16
         Dim wRetBoolean As Boolean = False
@@ -459,10 +459,10 @@ Partial Public Class mainForm
                 ' bulk transfer.
                 If Not AdjModule.m_AdressHashtable(wADRESS) Is Nothing And j < RECVSENDWORD_MAX And wADRESS <> SCC_ADRESS Then
 
-                    If bRet2 = False Then
+                    If nextFlag = False Then
                         j = 1
                         wStartADRESS = wADRESS
-                        bRet2 = True
+                        nextFlag = True
 
                     Else
                         j = j + 1
@@ -492,7 +492,7 @@ Partial Public Class mainForm
                     Continue Do
                 End If
 
-                If pBool = True Then
+                If showProgress = True Then
                     SetProgressBar(wADRESS, 1)
                 End If
 
@@ -506,7 +506,7 @@ Partial Public Class mainForm
                 End If
 
                 j = 0
-                bRet2 = False
+                nextFlag = False
 
             Loop
             ' Writes back the nonzero value read from address 40900. This also runs when the bulk
