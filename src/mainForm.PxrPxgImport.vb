@@ -80,7 +80,7 @@ Partial Public Class mainForm
         Dim bResult As Boolean
         Dim tSplit1 As String()
         Dim m_Hash As Hashtable
-        Dim strPFXValue As String = ""
+        Dim strPXXValue As String = ""
         Dim sr As StreamReader = Nothing
 
         Try
@@ -152,10 +152,10 @@ Partial Public Class mainForm
             For i = 0 To m_Datatable.Rows.Count - 1
                 With m_Datatable.Rows(i)
                     If Not IsNothing(m_Hash(m_Datatable.Rows(i).Item("PXXAbbrName"))) Then
-                        strPFXValue = m_Hash(m_Datatable.Rows(i).Item("PXXAbbrName"))
+                        strPXXValue = m_Hash(m_Datatable.Rows(i).Item("PXXAbbrName"))
                         If Not IsNothing(m_PXFHashtable(m_Datatable.Rows(i).Item("PXFAbbrName"))) Then
                             m_PXFHashtable.Item(m_Datatable.Rows(i).Item("PXFAbbrName")) = _
-                                PXRPXGValue(m_PXFHashtable, m_Datatable, i, strPFXValue.Trim())
+                                PXRPXGValue(m_PXFHashtable, m_Datatable, i, strPXXValue.Trim())
                         End If
                     End If
                 End With
@@ -208,7 +208,7 @@ Partial Public Class mainForm
         Dim AttrString As String
         Dim tSplit As String()
         Dim tSplit1 As String()
-        Dim strAttr As String
+        Dim strFormula As String
 
         Try
             ' A non-numeric value throws before result is set, so the function returns 0.
@@ -220,11 +220,11 @@ Partial Public Class mainForm
                     i = 0
                     Formula = 0
                     If Not IsDBNull(.Item("Formula")) Then
-                        strAttr = .Item("Formula")
-                        If Not strAttr.Trim().Equals("") Then
+                        strFormula = .Item("Formula")
+                        If Not strFormula.Trim().Equals("") Then
                             ' A non-integer Formula text throws here, and the function returns the
                             ' raw number.
-                            Formula = strAttr
+                            Formula = strFormula
                         End If
                     End If
                     ' Formula 7 rows hold a "result,key" pair rather than a choice list, so they
@@ -249,73 +249,73 @@ Partial Public Class mainForm
                             Case 1  ' Gain ... 
                                 If dValue <= 0 Then
                                     result = 0.1
-                                    m_PXFHashtable("CtRL") = CInt(0)
+                                    m_PXFHashtable("CtRL") = 0
                                 End If
                             Case 2  ' Filter frequency
                                 Select Case CInt(mValue)
                                     Case 0
-                                        m_PXFHashtable("FLo1") = CInt(-5)
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = -5
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 1
-                                        m_PXFHashtable("FLo1") = CInt(105)
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = 105
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 2
-                                        m_PXFHashtable("FLo1") = CInt(-5)
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = -5
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 3
-                                        m_PXFHashtable("FLo1") = CInt(105)
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = 105
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 4
-                                        m_PXFHashtable("FLo1") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = -5
                                         ' FLo1 becomes 105 for odd codes and -5 for even ones.
                                         ' FLo2 becomes 105 only for 6, 7, 10, 11, 14, 15, 18 and
                                         ' 19. Codes outside 0 to 19 leave both keys untouched.
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 5
-                                        m_PXFHashtable("FLo1") = CInt(105)
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = 105
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 6
-                                        m_PXFHashtable("FLo1") = CInt(-5)
-                                        m_PXFHashtable("FLo2") = CInt(105)
+                                        m_PXFHashtable("FLo1") = -5
+                                        m_PXFHashtable("FLo2") = 105
                                     Case 7
-                                        m_PXFHashtable("FLo1") = CInt(105)
-                                        m_PXFHashtable("FLo2") = CInt(105)
+                                        m_PXFHashtable("FLo1") = 105
+                                        m_PXFHashtable("FLo2") = 105
                                     Case 8
-                                        m_PXFHashtable("FLo1") = CInt(-5)
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = -5
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 9
-                                        m_PXFHashtable("FLo1") = CInt(105)
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = 105
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 10
-                                        m_PXFHashtable("FLo1") = CInt(-5)
-                                        m_PXFHashtable("FLo2") = CInt(105)
+                                        m_PXFHashtable("FLo1") = -5
+                                        m_PXFHashtable("FLo2") = 105
                                     Case 11
-                                        m_PXFHashtable("FLo1") = CInt(105)
-                                        m_PXFHashtable("FLo2") = CInt(105)
+                                        m_PXFHashtable("FLo1") = 105
+                                        m_PXFHashtable("FLo2") = 105
                                     Case 12
-                                        m_PXFHashtable("FLo1") = CInt(-5)
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = -5
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 13
-                                        m_PXFHashtable("FLo1") = CInt(105)
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = 105
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 14
-                                        m_PXFHashtable("FLo1") = CInt(-5)
-                                        m_PXFHashtable("FLo2") = CInt(105)
+                                        m_PXFHashtable("FLo1") = -5
+                                        m_PXFHashtable("FLo2") = 105
                                     Case 15
-                                        m_PXFHashtable("FLo1") = CInt(105)
-                                        m_PXFHashtable("FLo2") = CInt(105)
+                                        m_PXFHashtable("FLo1") = 105
+                                        m_PXFHashtable("FLo2") = 105
                                     Case 16
-                                        m_PXFHashtable("FLo1") = CInt(-5)
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = -5
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 17
-                                        m_PXFHashtable("FLo1") = CInt(105)
-                                        m_PXFHashtable("FLo2") = CInt(-5)
+                                        m_PXFHashtable("FLo1") = 105
+                                        m_PXFHashtable("FLo2") = -5
                                     Case 18
-                                        m_PXFHashtable("FLo1") = CInt(-5)
-                                        m_PXFHashtable("FLo2") = CInt(105)
+                                        m_PXFHashtable("FLo1") = -5
+                                        m_PXFHashtable("FLo2") = 105
                                     Case 19
-                                        m_PXFHashtable("FLo1") = CInt(105)
-                                        m_PXFHashtable("FLo2") = CInt(105)
+                                        m_PXFHashtable("FLo1") = 105
+                                        m_PXFHashtable("FLo2") = 105
                                 End Select
                             Case 3  ' CtrL Freq.
                                 ' Adds onto whatever this PXF entry already holds and discards the
@@ -333,22 +333,22 @@ Partial Public Class mainForm
                                 ' SPEd nor the result.
                                 Select Case CInt(mValue)
                                     Case 0
-                                        m_PXFHashtable("SPEd") = CInt(0)
+                                        m_PXFHashtable("SPEd") = 0
                                         result = 1
                                     Case 1
-                                        m_PXFHashtable("SPEd") = CInt(0)
+                                        m_PXFHashtable("SPEd") = 0
                                         result = 2
                                     Case 2
-                                        m_PXFHashtable("SPEd") = CInt(0)
+                                        m_PXFHashtable("SPEd") = 0
                                         result = 0
                                     Case 3
-                                        m_PXFHashtable("SPEd") = CInt(1)
+                                        m_PXFHashtable("SPEd") = 1
                                         result = 1
                                     Case 4
-                                        m_PXFHashtable("SPEd") = CInt(1)
+                                        m_PXFHashtable("SPEd") = 1
                                         result = 2
                                     Case 5
-                                        m_PXFHashtable("SPEd") = CInt(1)
+                                        m_PXFHashtable("SPEd") = 1
                                         result = 0
                                 End Select
                             Case 6  ' Meas time.
@@ -369,40 +369,40 @@ Partial Public Class mainForm
                                                 m_PXFHashtable.Item(tSplit1(1)) = mValue
                                                 result = CInt(tSplit1(0))
                                             Case 35
-                                                m_PXFHashtable.Item(tSplit1(1)) = CInt(0)
-                                                result = CInt(25)
+                                                m_PXFHashtable.Item(tSplit1(1)) = 0
+                                                result = 25
                                             Case 41
                                                 ' The codes written for 41 to 43 (37, 38, 41) fall
                                                 ' in the ranges GetUnitNameByAbbrName maps to V and
                                                 ' mV.
-                                                m_PXFHashtable.Item(tSplit1(1)) = CInt(37)
+                                                m_PXFHashtable.Item(tSplit1(1)) = 37
                                                 result = CInt(tSplit1(0))
                                             Case 42
-                                                m_PXFHashtable.Item(tSplit1(1)) = CInt(38)
+                                                m_PXFHashtable.Item(tSplit1(1)) = 38
                                                 result = CInt(tSplit1(0))
                                             Case 43
-                                                m_PXFHashtable.Item(tSplit1(1)) = CInt(41)
+                                                m_PXFHashtable.Item(tSplit1(1)) = 41
                                                 result = CInt(tSplit1(0))
                                             Case 51 To 56
-                                                m_PXFHashtable.Item(tSplit1(1)) = CInt(0)
+                                                m_PXFHashtable.Item(tSplit1(1)) = 0
                                                 ' For example, 51 gives 10 and 56 gives 15. Likewise
                                                 ' 60 to 63 give 20 to 23, and 71 to 102 give 170 to
                                                 ' 201.
-                                                result = CType(mValue, Double) - CDbl(51) + CDbl(10)
+                                                result = CType(mValue, Double) - 51 + 10
                                             Case 60 To 63
-                                                m_PXFHashtable.Item(tSplit1(1)) = CInt(0)
-                                                result = CType(mValue, Double) - CDbl(60) + CDbl(20)
+                                                m_PXFHashtable.Item(tSplit1(1)) = 0
+                                                result = CType(mValue, Double) - 60 + 20
                                             Case 65
-                                                m_PXFHashtable.Item(tSplit1(1)) = CInt(0)
-                                                result = CInt(24)
+                                                m_PXFHashtable.Item(tSplit1(1)) = 0
+                                                result = 24
                                             Case Else
-                                                If (CType(mValue, Double) >= CDbl(71)) And _
-                                                    CType(mValue, Double) <= CDbl(102) Then
+                                                If (CType(mValue, Double) >= 71) And _
+                                                    CType(mValue, Double) <= 102 Then
                                                     ' 設定TC數據的
-                                                    m_PXFHashtable.Item(tSplit1(1)) = CInt(0)
-                                                    result = CType(mValue, Double) - CDbl(71) + CDbl(170)
+                                                    m_PXFHashtable.Item(tSplit1(1)) = 0
+                                                    result = CType(mValue, Double) - 71 + 170
                                                 Else
-                                                    m_PXFHashtable.Item(tSplit1(1)) = CInt(0)
+                                                    m_PXFHashtable.Item(tSplit1(1)) = 0
                                                     result = CInt(tSplit1(0))
                                                 End If
                                         End Select
@@ -413,10 +413,10 @@ Partial Public Class mainForm
                                 ' Values between -3 and 103, such as 102.9, pass through
                                 ' unchanged.
                                 If dValue <= -3 Then
-                                    result = CInt(-5)
+                                    result = -5
                                 End If
                                 If dValue >= 103 Then
-                                    result = CInt(105)
+                                    result = 105
                                 End If
                         End Select
                     End If
