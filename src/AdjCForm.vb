@@ -69,7 +69,7 @@ Public Class AdjCForm
 
     Private Sub AdjCForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim tmpMsg As String
-        Dim tmpCommand As String
+        Dim tmpColumn As String
         ' Adjust stays disabled until OK has read the current values and begun a step.
         BtnStart.Enabled = False
         Me.Text = m_AdjTable.Rows(AdjIndex).Item("ATITLE") + " adjustment"
@@ -79,17 +79,17 @@ Public Class AdjCForm
         ' Model 4 uses the AMSG11 and AMSG21 columns, and every other model uses AMSG12 and
         ' AMSG22.
         If g_Pilc.m_Model = 4 Then
-            tmpCommand = "AMSG11"
+            tmpColumn = "AMSG11"
         Else
-            tmpCommand = "AMSG12"
+            tmpColumn = "AMSG12"
         End If
-        tmpMsg = tmpMsg + "Connect " + m_AdjTable.Rows(AdjIndex).Item(tmpCommand) + " meter to " + m_AdjTable.Rows(AdjIndex).Item(tmpCommand) + "  output terminal," + vbCrLf
+        tmpMsg = tmpMsg + "Connect " + m_AdjTable.Rows(AdjIndex).Item(tmpColumn) + " meter to " + m_AdjTable.Rows(AdjIndex).Item(tmpColumn) + "  output terminal," + vbCrLf
         If g_Pilc.m_Model = 4 Then
-            tmpCommand = "AMSG21"
+            tmpColumn = "AMSG21"
         Else
-            tmpCommand = "AMSG22"
+            tmpColumn = "AMSG22"
         End If
-        tmpMsg = tmpMsg + m_AdjTable.Rows(AdjIndex).Item(tmpCommand) + " as load. " + vbCrLf
+        tmpMsg = tmpMsg + m_AdjTable.Rows(AdjIndex).Item(tmpColumn) + " as load. " + vbCrLf
         tmpMsg = tmpMsg + "Then press[OK] and [Adjust]. " + vbCrLf
         tmpMsg = tmpMsg + "If there are some error,change ""ZERO value"" using" + vbCrLf
         tmpMsg = tmpMsg + "[up] and/or [down]key and/or write parameter to Box directly" + vbCrLf
@@ -100,17 +100,17 @@ Public Class AdjCForm
 
         tmpMsg = m_AdjTable.Rows(AdjIndex).Item("ATITLE") + " SPAN adjustment." + vbCrLf
         If g_Pilc.m_Model = 4 Then
-            tmpCommand = "AMSG11"
+            tmpColumn = "AMSG11"
         Else
-            tmpCommand = "AMSG12"
+            tmpColumn = "AMSG12"
         End If
-        tmpMsg = tmpMsg + "Connect " + m_AdjTable.Rows(AdjIndex).Item(tmpCommand) + " meter to " + m_AdjTable.Rows(AdjIndex).Item(tmpCommand) + "  output terminal," + vbCrLf
+        tmpMsg = tmpMsg + "Connect " + m_AdjTable.Rows(AdjIndex).Item(tmpColumn) + " meter to " + m_AdjTable.Rows(AdjIndex).Item(tmpColumn) + "  output terminal," + vbCrLf
         If g_Pilc.m_Model = 4 Then
-            tmpCommand = "AMSG21"
+            tmpColumn = "AMSG21"
         Else
-            tmpCommand = "AMSG22"
+            tmpColumn = "AMSG22"
         End If
-        tmpMsg = tmpMsg + m_AdjTable.Rows(AdjIndex).Item(tmpCommand) + " as load. Then press[Adjust]. " + vbCrLf
+        tmpMsg = tmpMsg + m_AdjTable.Rows(AdjIndex).Item(tmpColumn) + " as load. Then press[Adjust]. " + vbCrLf
         tmpMsg = tmpMsg + "If there are some error,change ""SPAN value"" using" + vbCrLf
         tmpMsg = tmpMsg + "[up] and/or [down]key and/or write parameter to Box directly" + vbCrLf
         tmpMsg = tmpMsg + "and press [Adjust]. Then output changes. " + vbCrLf

@@ -383,7 +383,7 @@ Module AdjModule
     ''' every press then sends the test command with the level (0, 2 = 50 %, 4 = 100 %).
     ''' An address of 0 means none.
     ''' </summary>
-    Public Sub SendTestCVStart(ByVal cmd As Integer, ByVal kind As Integer, ByVal level As Integer, ByVal p4 As Integer, ByVal tcAdr As UShort, ByRef mInit As Integer, ByRef mTC As Long, ByVal caption As String, ByVal tdAdr As UShort, ByVal tdData As UShort)
+    Public Sub SendTestCVStart(ByVal cmd As Integer, ByVal kind As Integer, ByVal level As Integer, ByVal data2 As Integer, ByVal tcAdr As UShort, ByRef mInit As Integer, ByRef mTC As Long, ByVal caption As String, ByVal tdAdr As UShort, ByVal tdData As UShort)
         Dim sendWordData(0) As UShort
         Try
             If mInit = -1 Then
@@ -399,7 +399,7 @@ Module AdjModule
                 End If
                 mInit = 1
             End If
-            SendTestCommand(cmd, kind, level, p4, caption)
+            SendTestCommand(cmd, kind, level, data2, caption)
         Catch ex As Exception
             MessageOutPut(m_AdjMainForm.CommunicationResult, caption, ex.Message, 3)
         End Try

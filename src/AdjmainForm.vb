@@ -365,16 +365,16 @@ Public Class AdjmainForm
                     Exit Sub
                 End If
                 Dim d As CompareInfo
-                Dim Str1 As String = m_mainForm.PILCToolStripStatusLabel.Text
+                Dim pilcStr As String = m_mainForm.PILCToolStripStatusLabel.Text
                 ' For display only, a trimmed length over 8 gets a hyphen after the eighth
                 ' character, so "ABCDEFGHIJ" shows "ABCDEFGH-IJ". g_Pilc.m_pilcstr keeps the text
                 ' unchanged.
-                If Str1.Trim.Length > 8 Then
-                    PILCToolStripStatusLabel.Text = Str1.Substring(0, 8) + "-" + Str1.Substring(8)
+                If pilcStr.Trim.Length > 8 Then
+                    PILCToolStripStatusLabel.Text = pilcStr.Substring(0, 8) + "-" + pilcStr.Substring(8)
                 Else
-                    PILCToolStripStatusLabel.Text = Str1
+                    PILCToolStripStatusLabel.Text = pilcStr
                 End If
-                g_Pilc.m_pilcstr = Str1
+                g_Pilc.m_pilcstr = pilcStr
                 SerNoToolStripStatusLabel.Text = m_mainForm.SerNoToolStripStatusLabel.Text
                 g_Pilc.m_serinostr = SerNoToolStripStatusLabel.Text
                 ' A code without "PXF" is replaced by "PXF" plus 17 spaces, 20 characters in all,
@@ -661,9 +661,9 @@ Public Class AdjmainForm
     'RSV
     Private Sub BtnAdjRSV_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnAdjRSV.Click
         ' RSV, CT and PFB each open their own form but keep the same AdjIndex numbering, 6 to 8.
-        Dim m_tet As New AdjRSVForm()
+        Dim m_trsv As New AdjRSVForm()
         AdjIndex = 6
-        m_tet.Show()
+        m_trsv.Show()
     End Sub
     'CT
     Private Sub BtnAdjCT_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnAdjCT.Click

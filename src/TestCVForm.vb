@@ -74,7 +74,6 @@ Public Class TestCVForm
     Private Sub TestCVForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim mHelpMsg As String
         Dim mTitle, mUnit As String
-        Dim mMsg() As String
 
         Me.Text = m_TestTable.Rows(TestIndex).Item("ATITLE")
         TitLabel.Text = Me.Text
@@ -88,8 +87,7 @@ Public Class TestCVForm
         mUnit = Others.ChgDBItemToString(m_TestTable.Rows(TestIndex).Item("UNIT"))
 
         mHelpMsg = "Press ""OUT%"",measure the " & mTitle
-        mMsg = New String() {mHelpMsg, " output and write the ", mTitle, " [", mUnit, "]"}
-        mHelpMsg = String.Concat(mMsg)
+        mHelpMsg = mHelpMsg & " output and write the " & mTitle & " [" & mUnit & "]"
         mHelpMsg = mHelpMsg & " to " & mTitle
         mHelpMsg = mHelpMsg & " box." & vbCrLf
         mHelpMsg = mHelpMsg & "When you finish all three output check,press ""Judge""." & vbCrLf
@@ -159,10 +157,10 @@ Public Class TestCVForm
     Private Sub BtnJudge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnJudge.Click
         SetPicBackColor(3, mPicture)
 
-        Dim mSL, mSH, wMV, ValZero, ValFifty, ValHunted As Double
+        Dim mSL, mSH, wACC, ValZero, ValFifty, ValHunted As Double
         mSL = Others.ChgDBItemToDouble(m_TestTable.Rows(TestIndex).Item("SL"))
         mSH = Others.ChgDBItemToDouble(m_TestTable.Rows(TestIndex).Item("SH"))
-        wMV = Others.ChgDBItemToDouble(m_TestTable.Rows(TestIndex).Item("ACC"))
+        wACC = Others.ChgDBItemToDouble(m_TestTable.Rows(TestIndex).Item("ACC"))
         ' An empty or non-numeric entry is judged as 0, so a blank box is never left unmarked.
         Try
             ValZero = CDbl(O0.Text)
@@ -180,9 +178,9 @@ Public Class TestCVForm
             ValHunted = 0
         End Try
 
-        Judge(mSL, mSH, wMV, ValZero, 0, J0)
-        Judge(mSL, mSH, wMV, ValFifty, 50, J50)
-        Judge(mSL, mSH, wMV, ValHunted, 100, J100)
+        Judge(mSL, mSH, wACC, ValZero, 0, J0)
+        Judge(mSL, mSH, wACC, ValFifty, 50, J50)
+        Judge(mSL, mSH, wACC, ValHunted, 100, J100)
     End Sub
 
     ''' <summary>

@@ -48,9 +48,9 @@ Partial Public Class TestDoForm
         ' (j - 1) * 8 + n - 1.
         mCMD = ChgDBItemToInt(m_TestTable.Rows(TestIndex).Item("ACMD"))
         mKind = ChgDBItemToUShort(m_TestTable.Rows(TestIndex).Item("AKIND"))
-        ReDim mPArM1(7), mLEDJudge(23), mOUTJudge(23)
+        ReDim mParm(7), mLEDJudge(23), mOUTJudge(23)
         For i = 0 To 7
-            mPArM1(i) = ChgDBItemToUShort(m_DoTable.Rows(i).Item("PARM"))
+            mParm(i) = ChgDBItemToUShort(m_DoTable.Rows(i).Item("PARM"))
             For j = 0 To 2
                 mLEDJudge((j * 8) + i) = ChgDBItemToInt(m_DoTable.Rows(i).Item("LED" & (j + 1)))
                 mOUTJudge((j * 8) + i) = ChgDBItemToInt(m_DoTable.Rows(i).Item("OUT" & (j + 1)))
@@ -173,7 +173,7 @@ Partial Public Class TestDoForm
         Dim WaitingDlg As New WaitingForm
 
         WaitingDlg.Show()
-        mResult = SendTestCommand(mCMD, mKind, mPArM1(mIndex), 0, Me.Text)
+        mResult = SendTestCommand(mCMD, mKind, mParm(mIndex), 0, Me.Text)
         If mResult = False Then
             WaitingDlg.Close()
             MsgBox("Failed to reset alarm testing mode." & vbCrLf & _

@@ -385,7 +385,7 @@ Partial Public Class TestDoForm
     ''' This array is unsized like the buffers above. UShort is the same 16-bit unsigned type as
     ''' UInt16, so values move between them without conversion.
     ''' </summary>
-    Dim mPArM1() As UShort
+    Dim mParm() As UShort
     Dim mKind As UInt16
     ''' <summary>
     ''' This field is typed as Object, so the compiler does not check what is stored here or what is
