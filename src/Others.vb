@@ -642,7 +642,7 @@ Module Others
 
             Try
                 ' Split expects "." between hours and minutes in the formatted text.
-                Dim mTemp As String() = Format(m_Value, TIME_FORMAT).ToString.Split("."c)
+                Dim mTemp As String() = Format(m_Value, TIME_FORMAT).Split("."c)
                 If CLng(mTemp(0)) > 99 Then
                     bRetOK = False
                     GoTo ExitHere
@@ -851,7 +851,7 @@ ExitHere:
                         ' The child index counts every child node, not only Details. With
                         ' StartNo=10 and mNo=12, the match is the third child of the Major node.
                         If mNo = (startIndex + j) Then
-                            Return node.Attributes(COLUMN_NAME).Value.ToString
+                            Return node.Attributes(COLUMN_NAME).Value
                         End If
                     End If
 

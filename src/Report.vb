@@ -305,9 +305,6 @@ Public Class Report
 
     Private Sub SaveReport(ByVal fName As String, ByVal dGrid As DataGridView)
 
-        Dim outPutString As String = ""
-        Dim soutPutString As String = ""
-        Dim tmpString As String = ""
         Dim streamWriteData As String
 
         ' An existing file is overwritten, in the EncodingCode encoding.
@@ -380,7 +377,7 @@ Public Class Report
         Dim iketa As Integer = 0
 
         Try
-            Dim i, k, dsize, rtn As Integer
+            Dim i, k, dsize As Integer
             Dim dCodeString As String
 
             dsize = mstr.Length

@@ -2,8 +2,6 @@ Imports System.IO
 Imports System.Text
 Imports System.Drawing.Color
 
-Imports BitArray = System.Collections.BitArray
-
 
 Partial Public Class mainForm
     Inherits System.Windows.Forms.Form
